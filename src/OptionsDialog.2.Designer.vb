@@ -1,0 +1,56 @@
+Partial Class OptionsDialog
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SecondWidthUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents SecondHighlightColorButton As System.Windows.Forms.Button
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents SecondColorButton As System.Windows.Forms.Button
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents HandsTailLengthUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents MarkersTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents SymbolsTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents BigMarkersLengthUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents BigMarkersWidthUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents BigMarkersHighlightColorButton As System.Windows.Forms.Button
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents BigMarkersColorButton As System.Windows.Forms.Button
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents BigMarkersViewComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents BigMarkersStyleComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CenterPointTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents CenterRadiusUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents CenterHighlightColorButton As System.Windows.Forms.Button
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents CenterColorButton As System.Windows.Forms.Button
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents BigMarkersRadiusUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents SymbolsRadiusUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents SymbolsVisibleCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SymbolsViewComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents SymbolsStyleComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SymbolsHighlightColorButton As System.Windows.Forms.Button
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class OptionsDialog
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SymbolsColorButton As System.Windows.Forms.Button
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents ClockSizeUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents SizeLabel As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents LocationYUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents LocationXUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
+    Friend WithEvents BackgroundTimeFontButton As System.Windows.Forms.Button
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
+    Friend WithEvents BackgroundTimeOffsetYUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents BackgroundTimeOffsetXUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox18 As System.Windows.Forms.GroupBox
+    Friend WithEvents SymbolsOffsetYUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents SymbolsOffsetXUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox19 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents SmallMarkersRadiusUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents SmallMarkersVisibleCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents SmallMarkersStyleComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SmallMarkersLengthUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents SmallMarkersWidthUpDown As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents SmallMarkersHighlightColorButton As System.Windows.Forms.Button
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents SmallMarkersColorButton As System.Windows.Forms.Button
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents SymbolsFontButton As System.Windows.Forms.Button
+    Friend WithEvents SymbolsUpRightCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents MarkersBrushComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SymbolsBrushComboBox As System.Windows.Forms.ComboBox
+End Class
