@@ -53,4 +53,9 @@ Partial Class OptionsDialog
     Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
     Friend WithEvents SecondLengthUpDown As System.Windows.Forms.NumericUpDown
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+    End Sub
+
 End Class

@@ -1,0 +1,6 @@
+Public Class DataGridViewDateTimeColumn
+    Inherits DataGridViewTextBoxColumn
+
+    Public Property ShowUpDown As Boolean
+
+End Class

@@ -1,0 +1,6 @@
+Partial Public Class DigitalClock
+
+    Private Sub SetDesignatorBounds()
+    End Sub
+
+End Class

@@ -1,0 +1,26 @@
+Imports System.IO
+
+''' <summary>
+''' Appends entries to ErrorLog.txt in the user's application-data folder for this program.
+''' </summary>
+Public NotInheritable Class ErrorLog
+
+    Private Sub New()
+    End Sub
+
+    Public Shared ReadOnly Property FilePath() As String
+        Get
+            Return Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "ErrorLog.txt")
+        End Get
+    End Property
+
+    Public Shared Sub ExceptionToFile(ByVal ex As Exception, ByVal eventType As TraceEventType)
+        EntryToFile(ex.ToString(), eventType)
+    End Sub
+
+    Public Shared Sub EntryToFile(ByVal text As String, ByVal eventType As TraceEventType)
+        Directory.CreateDirectory(Path.GetDirectoryName(FilePath))
+        File.AppendAllText(FilePath, String.Format("{0:u} {1}: {2}{3}", Date.Now, eventType, text, Environment.NewLine))
+    End Sub
+
+End Class

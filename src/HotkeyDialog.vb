@@ -1,0 +1,6 @@
+Public Class HotkeyDialog
+    Inherits Form
+
+    Public Property Hotkey As Hotkey
+
+End Class
