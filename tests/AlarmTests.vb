@@ -1,0 +1,80 @@
+Public Class AlarmTests
+
+    Private Shared ReadOnly Table As New ClockDBDataSet.EventsTBDataTable()
+
+    Private Shared Function Row(ByVal alarm As AlarmType, ByVal time As Date, Optional ByVal ahead As Integer = 0, Optional ByVal active As Boolean = True) As ClockDBDataSet.EventsTBRow
+        Return Table.AddEventsTBRow(active, alarm.ToString(), time.Date, time, 0, CShort(ahead), "Notify", "", "", "")
+    End Function
+
+    <Fact>
+    Public Sub DueRuleFollowsTheAlarmType()
+        ' 2026-12-19 is a Saturday.
+        Dim saturday As New Date(2026, 12, 19, 7, 30, 0)
+        Dim monday As Date = saturday.AddDays(2)
+        Assert.True(ClockForm.IsDue(Row(AlarmType.Once, saturday), saturday, Date.MinValue))
+        Assert.False(ClockForm.IsDue(Row(AlarmType.Once, saturday), saturday.AddDays(1), Date.MinValue))
+        Assert.True(ClockForm.IsDue(Row(AlarmType.Daily, saturday), monday, Date.MinValue))
+        Assert.False(ClockForm.IsDue(Row(AlarmType.Daily, saturday), monday.AddMinutes(1), Date.MinValue))
+        Assert.True(ClockForm.IsDue(Row(AlarmType.Weekends, monday), saturday.AddDays(1), Date.MinValue))
+        Assert.False(ClockForm.IsDue(Row(AlarmType.Weekends, saturday), monday, Date.MinValue))
+        Assert.True(ClockForm.IsDue(Row(AlarmType.Mondays, saturday), monday, Date.MinValue))
+        Assert.False(ClockForm.IsDue(Row(AlarmType.Saturdays, saturday), monday, Date.MinValue))
+        Assert.True(ClockForm.IsDue(Row(AlarmType.AfterStart, saturday, 5), saturday.AddMinutes(5), saturday.AddSeconds(20)))
+    End Sub
+
+    <Fact>
+    Public Sub AheadEventsFireEarlierAndInactiveOnesNever()
+        Dim eventTime As New Date(2026, 12, 31, 0, 10, 0)
+        Assert.True(ClockForm.IsDue(Row(AlarmType.Once, eventTime, 15), eventTime.AddMinutes(-15), Date.MinValue))
+        Assert.False(ClockForm.IsDue(Row(AlarmType.Once, eventTime, 15), eventTime, Date.MinValue))
+        Assert.False(ClockForm.IsDue(Row(AlarmType.Once, eventTime, 0, False), eventTime, Date.MinValue))
+    End Sub
+
+End Class
+
+Public Class AlarmActionTests
+    Implements IDisposable
+
+    Private ReadOnly _clock As ClockForm = ShowClock()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
+
+    Private Function SavedRow(ByVal action As EventType, ByVal information As String, ByVal arguments As String) As ClockDBDataSet.EventsTBRow
+        Dim row = _clock.ClockDBDataSet.EventsTB.AddEventsTBRow(True, "Once", Date.Today, Date.Now, 0, 0, action.ToString(), information, arguments, "")
+        _clock.EventsTBTableAdapter.Update(_clock.ClockDBDataSet.EventsTB)
+        Return row
+    End Function
+
+    <Fact>
+    Public Sub ExecuteEventStartsItsProgram()
+        Dim script As String = IO.Path.GetTempFileName()
+        Dim output As String = script & ".out"
+        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo executed > ""$1""" & vbLf)
+        Process.Start("chmod", "+x " & script).WaitForExit()
+        _clock.RaiseAlarm(SavedRow(EventType.Execute, script, output))
+        Dim until As Date = Date.Now.AddSeconds(10)
+        Do Until IO.File.Exists(output) OrElse Date.Now > until
+            Pump(100)
+        Loop
+        Assert.Equal("executed", IO.File.ReadAllText(output).Trim())
+        Assert.Equal(-1, _clock.AlarmingId)
+    End Sub
+
+    <Fact>
+    Public Sub NotifyEventAlarmsUntilIGotIt()
+        Dim row = SavedRow(EventType.Notify, "Meeting", "")
+        _clock.RaiseAlarm(row)
+        Assert.Equal(row.Id, _clock.AlarmingId)
+
+        Dim events = DesktopAlarmClock.My.MyProject.Forms.EventsForm
+        events.View = ViewTypes.Alarming
+        _clock.EventsMenuItem.PerformClick()
+        Assert.Equal(ViewTypes.Alarming, events.ColoredEvents.GetEvent(row.Id).ViewType)
+        events.IGotItButton.PerformClick()
+        Assert.Equal(-1, _clock.AlarmingId)
+        Assert.Null(_clock.ClockDBDataSet.EventsTB.FindById(row.Id))
+    End Sub
+
+End Class
