@@ -1,5 +1,6 @@
 ' Stand-in for the outside AnalogClock library (its Clock control and clock elements), which
 ' cannot be had here: a small working replacement with only the members the program calls.
+' The elements themselves are in Elements.vb.
 Imports System.Collections.ObjectModel
 Imports System.Drawing.Drawing2D
 
@@ -44,59 +45,15 @@ Namespace AnalogClock
                 Return _brush
             End Get
             Set(ByVal value As Brush)
-                _brush = CType(value.Clone(), Brush)
+                ' The caller disposes its brush right after, so a copy is kept and the old one freed.
+                Dim copy As Brush = CType(value.Clone(), Brush)
+                If _brush IsNot Nothing Then _brush.Dispose()
+                _brush = copy
             End Set
         End Property
     End Class
 
     Public Delegate Sub PaintEventHandler(ByVal sender As Object, ByVal e As PaintEventArgs)
-
-    Public Class Hand
-        Public Property Color As Color
-        Public Property Tag As Object
-        Public Property Path As New GraphicsPath
-        Public Property Visible As Boolean = True
-        Public Property Width As Single = 4
-        Public Property RelativeRadius As Single = 0.8F
-        Public Property TailRelativeRadius As Single
-        Public Property Style As HandStyle
-        Public Property Motion As HandMotion
-    End Class
-
-    Public Class Marker
-        Public Property Color As Color
-        Public Property Tag As Object
-        Public Property Path As New GraphicsPath
-        Public Property Visible As Boolean = True
-        Public Property Width As Single = 1
-        Public Property RelativeRadius As Single = 1
-        Public Property RelativeLength As Single = 0.05F
-        Public Property Angle As Single
-        Public Property Style As MarkerStyle
-    End Class
-
-    Public Class Symbol
-        Public Property Color As Color
-        Public Property Tag As Object
-        Public Property Path As New GraphicsPath
-        Public Property Visible As Boolean = True
-        Public Property RelativeRadius As Single = 0.8F
-        Public Property Angle As Single
-        Public Property Style As SymbolStyle
-        Public Property Font As Font = Control.DefaultFont
-        Public Property Offset As Point
-        Public Property Upright As Boolean = True
-    End Class
-
-    Public Class Center
-        Public Property Color As Color
-        Public Property Tag As Object
-        Public Property Path As New GraphicsPath
-        Public Property Visible As Boolean = True
-        Public Property RelativeRadius As Single = 0.04F
-        Public Property Style As CenterStyle
-        Public Property PivotalPoint As PointF
-    End Class
 
     Public Class Clock
         Inherits Control
@@ -136,6 +93,126 @@ Namespace AnalogClock
                 Return BigMarkers.Count > 0
             End Get
         End Property
+
+        ' Repaints often enough for a sweeping second hand; a ticking one moves once a second.
+        Private WithEvents _timer As New System.Windows.Forms.Timer With {.Interval = 100}
+
+        ''' <summary>
+        ''' Creates the elements: minute i (0 at twelve, then clockwise) sits at angle 90 - 6 * i,
+        ''' kept within 0..359. Every fifth minute has a big marker and a symbol, the others a small
+        ''' marker, so BigMarkers(i) and Symbols(i) share an angle.
+        ''' </summary>
+        Public Sub New()
+            SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
+                     ControlStyles.UserPaint Or ControlStyles.ResizeRedraw, True)
+            BackgroundImageLayout = ImageLayout.Stretch
+            HourHand.Width = 4
+            HourHand.RelativeRadius = 0.6F
+            MinuteHand.Width = 3
+            MinuteHand.RelativeRadius = 0.8F
+            SecondHand.Width = 1
+            SecondHand.RelativeRadius = 0.9F
+            For i As Integer = 0 To 59
+                Dim angle As Single = (450 - 6 * i) Mod 360
+                If i Mod 5 = 0 Then
+                    BigMarkers.Add(New Marker With {.Angle = angle, .Width = 3, .RelativeLength = 0.08F})
+                    Symbols.Add(New Symbol With {.Angle = angle})
+                Else
+                    SmallMarkers.Add(New Marker With {.Angle = angle})
+                End If
+            Next
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            _timer.Start()
+        End Sub
+
+        Protected Overrides Sub OnHandleDestroyed(ByVal e As EventArgs)
+            _timer.Stop()
+            MyBase.OnHandleDestroyed(e)
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then _timer.Dispose()
+            MyBase.Dispose(disposing)
+        End Sub
+
+        Private Sub _timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
+            Invalidate()
+        End Sub
+
+        ''' <summary>
+        ''' The background (image stretched) is painted by the base control; then markers,
+        ''' symbols, SymbolsPainted, hands and centre, in that order.
+        ''' </summary>
+        Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
+            MyBase.OnPaint(e)
+            Dim g As Graphics = e.Graphics
+            g.SmoothingMode = SmoothingMode.AntiAlias
+            Dim pivot As New PointF(Width / 2.0F, Height / 2.0F)
+            CenterPoint.PivotalPoint = pivot
+
+            For Each marker As Marker In SmallMarkers
+                If marker.Visible Then
+                    marker.Build(pivot, Radius)
+                    Fill(g, marker, marker.Path, marker.Color, Sub(s, a) RaiseEvent SmallMarkerPainting(s, a))
+                End If
+            Next
+            For Each marker As Marker In BigMarkers
+                If marker.Visible Then
+                    marker.Build(pivot, Radius)
+                    Fill(g, marker, marker.Path, marker.Color, Sub(s, a) RaiseEvent BigMarkerPainting(s, a))
+                End If
+            Next
+            For Each symbol As Symbol In Symbols
+                If symbol.Visible Then
+                    symbol.Build(pivot, Radius, g.DpiY)
+                    Fill(g, symbol, symbol.Path, symbol.Color, Sub(s, a) RaiseEvent SymbolPainting(s, a))
+                End If
+            Next
+            RaiseEvent SymbolsPainted(Me, e)
+
+            ' Angles run counter-clockwise from three o'clock, so twelve is 90.
+            Dim now As Date = Value
+            If HourHand.Visible Then
+                HourHand.Build(pivot, Radius, CSng(90 - 30 * (now.Hour Mod 12 + now.Minute / 60 + Seconds(now, HourHand) / 3600)))
+                Fill(g, HourHand, HourHand.Path, HourHand.Color, Sub(s, a) RaiseEvent HourHandPainting(s, a))
+            End If
+            If MinuteHand.Visible Then
+                MinuteHand.Build(pivot, Radius, CSng(90 - 6 * (now.Minute + Seconds(now, MinuteHand) / 60)))
+                Fill(g, MinuteHand, MinuteHand.Path, MinuteHand.Color, Sub(s, a) RaiseEvent MinuteHandPainting(s, a))
+            End If
+            If SecondHand.Visible Then
+                SecondHand.Build(pivot, Radius, CSng(90 - 6 * Seconds(now, SecondHand)))
+                Fill(g, SecondHand, SecondHand.Path, SecondHand.Color, Sub(s, a) RaiseEvent SecondHandPainting(s, a))
+            End If
+            If CenterPoint.Visible Then
+                CenterPoint.Build(Radius)
+                Fill(g, CenterPoint, CenterPoint.Path, CenterPoint.Color, Sub(s, a) RaiseEvent CenterPointPainting(s, a))
+            End If
+        End Sub
+
+        ' A sweeping hand counts the milliseconds too, a ticking one whole seconds only.
+        Private Shared Function Seconds(ByVal now As Date, ByVal hand As Hand) As Double
+            If hand.Motion = HandMotion.Sweep Then Return now.Second + now.Millisecond / 1000.0
+            Return now.Second
+        End Function
+
+        ''' <summary>
+        ''' Offers the element a solid brush of its colour through its Painting event, then fills
+        ''' its path with whatever brush the handlers left.
+        ''' </summary>
+        Private Sub Fill(ByVal g As Graphics, ByVal element As Object, ByVal path As GraphicsPath, ByVal color As Color,
+                         ByVal raise As Action(Of Object, PaintEventArgs))
+            Dim args As New PaintEventArgs
+            Using brush As New SolidBrush(color)
+                args.Brush = brush
+            End Using
+            raise(element, args)
+            g.FillPath(args.Brush, path)
+            args.Brush.Dispose()
+        End Sub
     End Class
 
 End Namespace
