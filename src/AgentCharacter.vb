@@ -479,7 +479,7 @@ Public Class AgentCharacterReadOnlyCollection
 
 	Private Shared Function GetCharacterDirectory() As String
 		' look for characters inside default windows directory
-		Dim sysdir As New IO.DirectoryInfo(Environment.SystemDirectory)
+		Dim sysdir As New IO.DirectoryInfo(Environment.ExpandEnvironmentVariables("%windir%\system32"))
 		' The directory is found only when the system directory's parent is named "WINDOWS",
 		' compared case-insensitively. In every other case the result is empty, which leads to an
 		' empty collection and no watcher.
