@@ -5,10 +5,17 @@ Namespace ClockDBDataSetTableAdapters
         Public Property Connection As New Jet.JetConnection With {.ConnectionString = My.Settings.ClockDBConnectionString}
         Public Property ClearBeforeFill As Boolean = True
         Public Function Fill(ByVal dataTable As ClockDBDataSet.EventsTBDataTable) As Integer
-            Return 0
+            If Me.ClearBeforeFill Then
+                dataTable.Clear()
+            End If
+            Dim count As Integer = Me.Connection.Fill("EventsTB", dataTable)
+            dataTable.AcceptChanges()
+            Return count
         End Function
         Public Function Update(ByVal dataTable As ClockDBDataSet.EventsTBDataTable) As Integer
-            Return 0
+            Dim count As Integer = Me.Connection.Update("EventsTB", dataTable)
+            dataTable.AcceptChanges()
+            Return count
         End Function
     End Class
 
@@ -17,10 +24,17 @@ Namespace ClockDBDataSetTableAdapters
         Public Property Connection As New Jet.JetConnection With {.ConnectionString = My.Settings.ClockDBConnectionString}
         Public Property ClearBeforeFill As Boolean = True
         Public Function Fill(ByVal dataTable As ClockDBDataSet.ImagesTBDataTable) As Integer
-            Return 0
+            If Me.ClearBeforeFill Then
+                dataTable.Clear()
+            End If
+            Dim count As Integer = Me.Connection.Fill("ImagesTB", dataTable)
+            dataTable.AcceptChanges()
+            Return count
         End Function
         Public Function Update(ByVal dataTable As ClockDBDataSet.ImagesTBDataTable) As Integer
-            Return 0
+            Dim count As Integer = Me.Connection.Update("ImagesTB", dataTable)
+            dataTable.AcceptChanges()
+            Return count
         End Function
     End Class
 
