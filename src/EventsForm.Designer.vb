@@ -242,7 +242,6 @@ Partial Class EventsForm
         '
         Me.EventsTBBindingSource.DataMember = "EventsTB"
         Me.EventsTBBindingSource.DataSource = Me.ClockDBDataSet
-        Me.EventsTBBindingSource.Sort = "OnceDate,Time"
         '
         'ClockDBDataSet
         '
@@ -408,6 +407,7 @@ Partial Class EventsForm
         CType(Me.EventsTBDataGridView, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.EventsTBBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ClockDBDataSet, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.EventsTBBindingSource.Sort = "OnceDate,Time"
         CType(Me.EventsTBBindingNavigator, System.ComponentModel.ISupportInitialize).EndInit()
         Me.EventsTBBindingNavigator.ResumeLayout(False)
         Me.EventsTBBindingNavigator.PerformLayout()
