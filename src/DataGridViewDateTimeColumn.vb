@@ -16,7 +16,7 @@ Public Class DataGridViewDateTimeCell
     Inherits DataGridViewTextBoxCell
 
     Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal dataGridViewCellStyle As DataGridViewCellStyle)
-        MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+        ' No MyBase call: under Mono the text box cell would put its own text box in place of the picker.
         Dim ctl As DataGridViewDateTimeEditingControl = CType(DataGridView.EditingControl, DataGridViewDateTimeEditingControl)
         ' "d" edits the date, "t" the hour and minute.
         If dataGridViewCellStyle.Format = "t" Then
@@ -140,7 +140,10 @@ Public Class DataGridViewDateTimeEditingControl
     Protected Overrides Sub OnValueChanged(ByVal eventargs As EventArgs)
         ' Tells the grid that the cell has changed.
         _valueChanged = True
-        Me.EditingControlDataGridView.NotifyCurrentCellDirty(True)
+        ' Under Mono the grid is set only after the cell has set the picker up.
+        If Me.EditingControlDataGridView IsNot Nothing Then
+            Me.EditingControlDataGridView.NotifyCurrentCellDirty(True)
+        End If
         MyBase.OnValueChanged(eventargs)
     End Sub
 

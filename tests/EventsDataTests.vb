@@ -106,4 +106,34 @@ Public Class EventsDataTests
         form.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub DateAndTimeCellsAreEditedWithPickers()
+        DeleteDatabase()
+        Dim form As EventsForm = OpenEventsForm()
+        AddEvent(form, "Once", "Notify", "Dentist")
+        Dim grid As DataGridView = form.EventsTBDataGridView
+        grid.Refresh()
+
+        grid.CurrentCell = grid.Rows(0).Cells("DateColumn")
+        grid.BeginEdit(True)
+        Dim picker As DateTimePicker = grid.EditingControl
+        Assert.Equal(DateTimePickerFormat.Short, picker.Format)
+        Assert.False(picker.ShowUpDown)
+        grid.EndEdit()
+
+        grid.CurrentCell = grid.Rows(0).Cells("TimeColumn")
+        grid.BeginEdit(True)
+        picker = grid.EditingControl
+        Assert.Equal(DateTimePickerFormat.Custom, picker.Format)
+        Assert.Equal(Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortTimePattern, picker.CustomFormat)
+        Assert.True(picker.ShowUpDown)
+        ' A new time in the picker reaches the row when the edit ends.
+        picker.Value = picker.Value.Date.AddHours(6).AddMinutes(45)
+        grid.EndEdit()
+        Dim evRow As ClockDBDataSet.EventsTBRow = CType(grid.Rows(0).DataBoundItem, DataRowView).Row
+        Assert.Equal(New TimeSpan(6, 45, 0), evRow.Time.TimeOfDay)
+        form.EventsTBBindingNavigatorSaveItem.PerformClick()
+        form.Dispose()
+    End Sub
+
 End Class
