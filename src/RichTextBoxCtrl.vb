@@ -4,6 +4,18 @@ Public Class RichTextBoxCtrl
     Inherits RichTextBox
 
     ''' <summary>
+    ''' Keeps its own copy of the font: the text box draws with it later, and callers dispose theirs.
+    ''' </summary>
+    Public Shadows Property SelectionFont() As Font
+        Get
+            Return MyBase.SelectionFont
+        End Get
+        Set(ByVal value As Font)
+            MyBase.SelectionFont = CType(value.Clone(), Font)
+        End Set
+    End Property
+
+    ''' <summary>
     ''' Draws the characters from charFrom up to charTo, in their fonts, inside the page's margins,
     ''' line by line, and returns the index of the first character that did not fit.
     ''' </summary>

@@ -65,16 +65,17 @@ Public Class AlarmActionTests
     <Fact>
     Public Sub NotifyEventAlarmsUntilIGotIt()
         Dim row = SavedRow(EventType.Notify, "Meeting", "")
+        Dim id As Integer = row.Id
         _clock.RaiseAlarm(row)
-        Assert.Equal(row.Id, _clock.AlarmingId)
+        Assert.Equal(id, _clock.AlarmingId)
 
         Dim events = DesktopAlarmClock.My.MyProject.Forms.EventsForm
         events.View = ViewTypes.Alarming
         _clock.EventsMenuItem.PerformClick()
-        Assert.Equal(ViewTypes.Alarming, events.ColoredEvents.GetEvent(row.Id).ViewType)
+        Assert.Equal(ViewTypes.Alarming, events.ColoredEvents.GetEvent(id).ViewType)
         events.IGotItButton.PerformClick()
         Assert.Equal(-1, _clock.AlarmingId)
-        Assert.Null(_clock.ClockDBDataSet.EventsTB.FindById(row.Id))
+        Assert.Null(_clock.ClockDBDataSet.EventsTB.FindById(id))
     End Sub
 
 End Class

@@ -45,7 +45,8 @@ Public Class CalendarTests
         _clock.CalendarMenuItem.PerformClick()
         Dim events = DesktopAlarmClock.My.MyProject.Forms.EventsForm
         Assert.True(events.Visible)
-        Dim added = events.ClockDBDataSet.EventsTB.Single()
+        Dim added = CType(CType(events.EventsTBBindingSource.Current, DataRowView).Row, ClockDBDataSet.EventsTBRow)
+        Assert.Equal(1, events.EventsTBBindingSource.Count)
         Assert.Equal(Saturday, added.OnceDate)
         Assert.Equal(ViewTypes.Add, events.ColoredEvents.GetEvent(added.Id).ViewType)
     End Sub
@@ -57,7 +58,9 @@ Public Class CalendarTests
         events.View = ViewTypes.Add
         events.ShowEventsInputForm = False
         events.Show()
-        Assert.Equal({Saturday, Saturday.AddDays(1), Saturday.AddDays(2)}, events.ClockDBDataSet.EventsTB.Select(Function(r) r.OnceDate).ToArray())
+        Dim days = events.EventsTBBindingSource.List.Cast(Of DataRowView)().Select(Function(view) CDate(view("OnceDate")))
+        Assert.Equal({Saturday, Saturday.AddDays(1), Saturday.AddDays(2)}, days.OrderBy(Function(d) d).ToArray())
+        Assert.Equal(3, events.EventsTBDataGridView.RowCount)
     End Sub
 
 End Class
