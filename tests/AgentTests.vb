@@ -2,25 +2,8 @@ Public Class AgentTests
 
     Public Sub New()
         ' The collection looks for the characters under %windir%, here the placeholder folder in stubs.
-        Dim dir As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While Not IO.Directory.Exists(IO.Path.Combine(dir.FullName, "stubs", "AgentObjects", "WINDOWS"))
-            dir = dir.Parent
-        End While
-        Environment.SetEnvironmentVariable("windir", IO.Path.Combine(dir.FullName, "stubs", "AgentObjects", "WINDOWS"))
+        UseStubCharacters()
     End Sub
-
-    ''' <summary>
-    ''' Pumps the messages until the condition holds, for at most 20 seconds.
-    ''' </summary>
-    Private Shared Function Pump(ByVal condition As Func(Of Boolean)) As Boolean
-        Dim watch = Stopwatch.StartNew()
-        While Not condition()
-            If watch.Elapsed.TotalSeconds > 20 Then Return False
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
-        Return True
-    End Function
 
     ''' <summary>
     ''' The text in the character's window, Nothing when no window is there.
@@ -54,9 +37,9 @@ Public Class AgentTests
             Dim ac = characters.CurrentCharacter
             ac.SayDateAndTime(owner, "It is eight o'clock")
             Assert.True(ac.Visible)
-            Assert.True(Pump(Function() Spoken(ac)?.EndsWith("It is eight o'clock")))
+            Assert.True(PumpUntil(Function() Spoken(ac)?.EndsWith("It is eight o'clock")))
             ' the hide request completes and the character is unloaded
-            Assert.True(Pump(Function() Spoken(ac) Is Nothing))
+            Assert.True(PumpUntil(Function() Spoken(ac) Is Nothing))
             Assert.False(ac.Visible)
         End Using
     End Sub
@@ -77,18 +60,18 @@ Public Class AgentTests
             ac.Notify("Buy milk", at, AlarmType.Once)
             Assert.False(ac.CanNotify)
             ac.Notify("Refused", at, AlarmType.Daily)
-            Assert.True(Pump(listenUntilDone))
+            Assert.True(PumpUntil(listenUntilDone))
             Assert.Contains(heard, Function(t) t.EndsWith(settings.OnceAgent & " " & at.ToLongDateString() & " " & at.ToShortTimeString() & "."))
             Assert.Contains(heard, Function(t) t.EndsWith("Buy milk"))
             Assert.Contains(heard, Function(t) t.EndsWith(settings.InfoAgent))
             Assert.DoesNotContain(heard, Function(t) t.EndsWith("Refused"))
 
             ac.Notify(String.Empty, at, AlarmType.Daily)
-            Assert.True(Pump(listenUntilDone))
+            Assert.True(PumpUntil(listenUntilDone))
             Assert.Contains(heard, Function(t) t.EndsWith(settings.OthersAgent & " " & at.ToShortTimeString() & "."))
 
             ac.Hide()
-            Assert.True(Pump(Function() Spoken(ac) Is Nothing))
+            Assert.True(PumpUntil(Function() Spoken(ac) Is Nothing))
         End Using
     End Sub
 

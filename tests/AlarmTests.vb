@@ -51,13 +51,11 @@ Public Class AlarmActionTests
     Public Sub ExecuteEventStartsItsProgram()
         Dim script As String = IO.Path.GetTempFileName()
         Dim output As String = script & ".out"
-        IO.File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo executed > ""$1""" & vbLf)
-        Process.Start("chmod", "+x " & script).WaitForExit()
-        _clock.RaiseAlarm(SavedRow(EventType.Execute, script, output))
-        Dim until As Date = Date.Now.AddSeconds(10)
-        Do Until IO.File.Exists(output) OrElse Date.Now > until
-            Pump(100)
-        Loop
+        IO.File.WriteAllText(script, "echo executed > ""$1""" & vbLf)
+        _clock.RaiseAlarm(SavedRow(EventType.Execute, "/bin/sh", script & " " & output))
+        PumpUntil(Function() IO.File.Exists(output), 10000)
+        ' The launch completes on the message loop.
+        Pump(500)
         Assert.Equal("executed", IO.File.ReadAllText(output).Trim())
         Assert.Equal(-1, _clock.AlarmingId)
     End Sub

@@ -1,12 +1,5 @@
 Public Class ClockFormsTests
 
-    Private Shared Sub Pump(ByVal milliseconds As Integer)
-        Dim sw As Stopwatch = Stopwatch.StartNew
-        While sw.ElapsedMilliseconds < milliseconds
-            Application.DoEvents()
-        End While
-    End Sub
-
     Private Shared Function Shown(ByVal f As StopwatchForm) As Integer
         Dim n As Integer = 0
         For Each name As String In {"_h1", "_h2", "_m1", "_m2", "_s1", "_s2", "_ms1", "_ms2", "_ms3"}

@@ -4,10 +4,7 @@ Public Class EventsDataTests
     ''' The database file that EventsForm_Load opens, deleted so that each test starts empty.
     ''' </summary>
     Private Shared Sub DeleteDatabase()
-        Dim info = DesktopAlarmClock.My.MyProject.Application.Info
-        Dim path As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) &
-            "\" & info.CompanyName & "\" & info.ProductName & "\ClockDB.mdb"
-        IO.File.Delete(path)
+        IO.File.Delete(DatabasePath)
     End Sub
 
     Private Shared Function OpenEventsForm() As EventsForm

@@ -8,7 +8,7 @@ Friend Module FormDriver
     ''' Sets windir to the stubs' folder that holds the placeholder agent characters.
     ''' </summary>
     Public Sub UseStubCharacters()
-        Dim folder As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Dim folder As New IO.DirectoryInfo(IO.Path.GetDirectoryName(GetType(FormDriver).Assembly.Location))
         Do Until IO.Directory.Exists(IO.Path.Combine(folder.FullName, "stubs"))
             folder = folder.Parent
         Loop
@@ -35,6 +35,13 @@ Friend Module FormDriver
         For Each form In Application.OpenForms.Cast(Of Form)().ToArray()
             form.Dispose()
         Next
+        ' Default instances never shown are disposed too, before a finalizer meets them.
+        With DesktopAlarmClock.My.MyProject.Forms
+            .ClockForm = Nothing
+            .EventsForm = Nothing
+            .StopwatchForm = Nothing
+            .TimeZoneForm = Nothing
+        End With
         DesktopAlarmClock.My.MySettings.Default.Reload()
     End Sub
 
@@ -53,12 +60,21 @@ Friend Module FormDriver
         timer.Start()
     End Sub
 
-    Public Sub Pump(ByVal milliseconds As Integer)
-        Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
-        Do While Date.Now < until
+    ''' <summary>
+    ''' Pumps the messages until the condition holds, for at most the given time.
+    ''' </summary>
+    Public Function PumpUntil(ByVal condition As Func(Of Boolean), Optional ByVal milliseconds As Integer = 20000) As Boolean
+        Dim watch = Stopwatch.StartNew()
+        Do Until condition()
+            If watch.ElapsedMilliseconds > milliseconds Then Return False
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Loop
+        Return True
+    End Function
+
+    Public Sub Pump(ByVal milliseconds As Integer)
+        PumpUntil(Function() False, milliseconds)
     End Sub
 
 End Module
