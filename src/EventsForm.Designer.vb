@@ -43,7 +43,7 @@ Partial Class EventsForm
         Me.ArgumentsButtonColumn = New DesktopAlarmClock.DataGridViewDisableButtonColumn()
         Me.AttainColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.AttainButtonColumn = New DesktopAlarmClock.DataGridViewDisableButtonColumn()
-        Me.EventsTBBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.EventsTBBindingSource = New DesktopAlarmClock.CommitAwareBindingSource(Me.components)
         Me.ClockDBDataSet = New DesktopAlarmClock.ClockDBDataSet()
         Me.EventsTBBindingNavigator = New System.Windows.Forms.BindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()

@@ -523,6 +523,7 @@ Partial Class OptionsDialog
         Me.SecondHandVisibleCheckBox.Location = New System.Drawing.Point(10, 98)
         Me.SecondHandVisibleCheckBox.Size = New System.Drawing.Size(192, 20)
         Me.SecondHandVisibleCheckBox.Text = "Show the second hand"
+        Me.SecondHandVisibleCheckBox.Checked = True
         '
         'GroupBox4
         '
@@ -694,6 +695,7 @@ Partial Class OptionsDialog
         Me.BigMarkersVisibleCheckBox.Location = New System.Drawing.Point(10, 20)
         Me.BigMarkersVisibleCheckBox.Size = New System.Drawing.Size(192, 20)
         Me.BigMarkersVisibleCheckBox.Text = "Show big markers"
+        Me.BigMarkersVisibleCheckBox.Checked = True
         Me.Label24.Location = New System.Drawing.Point(10, 48)
         Me.Label24.Text = "Color"
         Me.Label24.AutoSize = True
@@ -760,6 +762,7 @@ Partial Class OptionsDialog
         Me.SmallMarkersVisibleCheckBox.Location = New System.Drawing.Point(10, 20)
         Me.SmallMarkersVisibleCheckBox.Size = New System.Drawing.Size(192, 20)
         Me.SmallMarkersVisibleCheckBox.Text = "Show small markers"
+        Me.SmallMarkersVisibleCheckBox.Checked = True
         Me.Label62.Location = New System.Drawing.Point(10, 48)
         Me.Label62.Text = "Color"
         Me.Label62.AutoSize = True
@@ -851,9 +854,11 @@ Partial Class OptionsDialog
         Me.SymbolsVisibleCheckBox.Location = New System.Drawing.Point(10, 20)
         Me.SymbolsVisibleCheckBox.Size = New System.Drawing.Size(192, 20)
         Me.SymbolsVisibleCheckBox.Text = "Show symbols"
+        Me.SymbolsVisibleCheckBox.Checked = True
         Me.SymbolsUpRightCheckBox.Location = New System.Drawing.Point(10, 46)
         Me.SymbolsUpRightCheckBox.Size = New System.Drawing.Size(192, 20)
         Me.SymbolsUpRightCheckBox.Text = "Upright"
+        Me.SymbolsUpRightCheckBox.Checked = True
         Me.Label44.Location = New System.Drawing.Point(10, 74)
         Me.Label44.Text = "Color"
         Me.Label44.AutoSize = True
