@@ -81,8 +81,6 @@ Public Class DataGridViewDateTimeEditingControl
 
     Public Sub ApplyCellStyleToEditingControl(ByVal dataGridViewCellStyle As DataGridViewCellStyle) Implements IDataGridViewEditingControl.ApplyCellStyleToEditingControl
         Me.Font = dataGridViewCellStyle.Font
-        Me.CalendarForeColor = dataGridViewCellStyle.ForeColor
-        Me.CalendarMonthBackground = dataGridViewCellStyle.BackColor
     End Sub
 
     Public Property EditingControlRowIndex() As Integer Implements IDataGridViewEditingControl.EditingControlRowIndex
