@@ -1,6 +1,3 @@
-Imports System.Drawing.Drawing2D
-Imports AnalogClock
-
 ''' <summary>
 ''' The main window: a borderless analog clock. Each appearance property is kept in the My.Settings
 ''' entry of the same name and applied to Clock1 the way the Options preview applies it.
@@ -124,11 +121,11 @@ Public Class ClockForm
         End Set
     End Property
 
-    Public Property HandsMotion() As HandMotion
+    Public Property HandsMotion() As AnalogClock.HandMotion
         Get
             Return My.Settings.HandsMotion
         End Get
-        Set(ByVal value As HandMotion)
+        Set(ByVal value As AnalogClock.HandMotion)
             My.Settings.HandsMotion = value
             Clock1.HourHand.Motion = value
             Clock1.MinuteHand.Motion = value
@@ -136,11 +133,11 @@ Public Class ClockForm
         End Set
     End Property
 
-    Public Property HandsStyle() As HandStyle
+    Public Property HandsStyle() As AnalogClock.HandStyle
         Get
             Return My.Settings.HandsStyle
         End Get
-        Set(ByVal value As HandStyle)
+        Set(ByVal value As AnalogClock.HandStyle)
             My.Settings.HandsStyle = value
             Clock1.HourHand.Style = value
             Clock1.MinuteHand.Style = value
@@ -400,11 +397,11 @@ Public Class ClockForm
         End Set
     End Property
 
-    Public Property CenterStyle() As CenterStyle
+    Public Property CenterStyle() As AnalogClock.CenterStyle
         Get
             Return My.Settings.CenterStyle
         End Get
-        Set(ByVal value As CenterStyle)
+        Set(ByVal value As AnalogClock.CenterStyle)
             My.Settings.CenterStyle = value
             Clock1.CenterPoint.Style = value
         End Set
@@ -470,11 +467,11 @@ Public Class ClockForm
         End Set
     End Property
 
-    Public Property BigMarkersStyle() As MarkerStyle
+    Public Property BigMarkersStyle() As AnalogClock.MarkerStyle
         Get
             Return My.Settings.BigMarkersStyle
         End Get
-        Set(ByVal value As MarkerStyle)
+        Set(ByVal value As AnalogClock.MarkerStyle)
             My.Settings.BigMarkersStyle = value
             For Each element In Clock1.BigMarkers
                 element.Style = value
@@ -542,11 +539,11 @@ Public Class ClockForm
         End Set
     End Property
 
-    Public Property SmallMarkersStyle() As MarkerStyle
+    Public Property SmallMarkersStyle() As AnalogClock.MarkerStyle
         Get
             Return My.Settings.SmallMarkersStyle
         End Get
-        Set(ByVal value As MarkerStyle)
+        Set(ByVal value As AnalogClock.MarkerStyle)
             My.Settings.SmallMarkersStyle = value
             For Each element In Clock1.SmallMarkers
                 element.Style = value
@@ -622,11 +619,11 @@ Public Class ClockForm
         End Set
     End Property
 
-    Public Property SymbolsStyle() As SymbolStyle
+    Public Property SymbolsStyle() As AnalogClock.SymbolStyle
         Get
             Return My.Settings.SymbolsStyle
         End Get
-        Set(ByVal value As SymbolStyle)
+        Set(ByVal value As AnalogClock.SymbolStyle)
             My.Settings.SymbolsStyle = value
             For Each element In Clock1.Symbols
                 element.Style = value
@@ -870,15 +867,15 @@ Public Class ClockForm
     ''' The mode is a LinearGradientMode or a HatchStyle; Solid keeps the clock's own brush.
     ''' </summary>
     Private Shared Sub SetBrush(ByVal e As AnalogClock.PaintEventArgs, ByVal kind As DrawingBrush, ByVal mode As Integer, _
-                                ByVal path As GraphicsPath, ByVal bounds As RectangleF, ByVal color As Color, ByVal highlight As Color)
+                                ByVal path As Drawing2D.GraphicsPath, ByVal bounds As RectangleF, ByVal color As Color, ByVal highlight As Color)
         Dim brush As Brush = Nothing
         Select Case kind
             Case DrawingBrush.Gradient
-                brush = New PathGradientBrush(path) With {.CenterColor = highlight, .SurroundColors = New Color() {color}}
+                brush = New Drawing2D.PathGradientBrush(path) With {.CenterColor = highlight, .SurroundColors = New Color() {color}}
             Case DrawingBrush.Hatch
-                brush = New HatchBrush(CType(mode, HatchStyle), color, highlight)
+                brush = New Drawing2D.HatchBrush(CType(mode, Drawing2D.HatchStyle), color, highlight)
             Case DrawingBrush.Linear
-                brush = New LinearGradientBrush(bounds, color, highlight, CType(mode, LinearGradientMode))
+                brush = New Drawing2D.LinearGradientBrush(bounds, color, highlight, CType(mode, Drawing2D.LinearGradientMode))
         End Select
         If brush IsNot Nothing Then
             e.Brush = brush
@@ -888,18 +885,18 @@ Public Class ClockForm
 
     Private Sub Clock1_HandPainting(ByVal sender As Object, ByVal e As AnalogClock.PaintEventArgs) _
         Handles Clock1.SecondHandPainting, Clock1.MinuteHandPainting, Clock1.HourHandPainting
-        Dim hand = DirectCast(sender, Hand)
+        Dim hand = DirectCast(sender, AnalogClock.Hand)
         If hand.Path.PointCount > 2 Then SetBrush(e, HandsDrawingBrush, HandsBrushMode, hand.Path, hand.Path.GetBounds(), hand.Color, hand.Tag)
     End Sub
 
     Private Sub Clock1_MarkerPainting(ByVal sender As Object, ByVal e As AnalogClock.PaintEventArgs) _
         Handles Clock1.SmallMarkerPainting, Clock1.BigMarkerPainting
-        Dim marker = DirectCast(sender, Marker)
+        Dim marker = DirectCast(sender, AnalogClock.Marker)
         If marker.Path.PointCount > 2 Then SetBrush(e, MarkersDrawingBrush, MarkersBrushMode, marker.Path, marker.Path.GetBounds(), marker.Color, marker.Tag)
     End Sub
 
     Private Sub Clock1_SymbolPainting(ByVal sender As Object, ByVal e As AnalogClock.PaintEventArgs) Handles Clock1.SymbolPainting
-        Dim symbol = DirectCast(sender, Symbol)
+        Dim symbol = DirectCast(sender, AnalogClock.Symbol)
         ' Symbols have no gradient, and a linear brush spans the whole face.
         If SymbolsDrawingBrush <> DrawingBrush.Gradient Then
             SetBrush(e, SymbolsDrawingBrush, SymbolsBrushMode, symbol.Path, New RectangleF(0, 0, Clock1.Width, Clock1.Height), symbol.Color, symbol.Tag)
@@ -907,11 +904,11 @@ Public Class ClockForm
     End Sub
 
     Private Sub Clock1_CenterPointPainting(ByVal sender As Object, ByVal e As AnalogClock.PaintEventArgs) Handles Clock1.CenterPointPainting
-        Dim center = DirectCast(sender, Center)
+        Dim center = DirectCast(sender, AnalogClock.Center)
         If center.Path.PointCount <= 2 Then Return
         SetBrush(e, CenterDrawingBrush, CenterBrushMode, center.Path, center.Path.GetBounds(), center.Color, center.Tag)
         If CenterDrawingBrush = DrawingBrush.Gradient Then
-            DirectCast(e.Brush, PathGradientBrush).CenterPoint = center.PivotalPoint
+            DirectCast(e.Brush, Drawing2D.PathGradientBrush).CenterPoint = center.PivotalPoint
         End If
     End Sub
 

@@ -1,5 +1,3 @@
-Imports System.ComponentModel
-
 ''' <summary>
 ''' A BindingSource that reports a new row as changed, not as added a second time, when the data
 ''' view commits it (Mono's data view does so), so that a bound grid keeps one row per item.
@@ -9,13 +7,13 @@ Public Class CommitAwareBindingSource
 
     Private _count As Integer
 
-    Public Sub New(ByVal container As IContainer)
+    Public Sub New(ByVal container As ComponentModel.IContainer)
         MyBase.New(container)
     End Sub
 
-    Protected Overrides Sub OnListChanged(ByVal e As ListChangedEventArgs)
-        If e.ListChangedType = ListChangedType.ItemAdded AndAlso Me.Count = _count Then
-            e = New ListChangedEventArgs(ListChangedType.ItemChanged, e.NewIndex)
+    Protected Overrides Sub OnListChanged(ByVal e As ComponentModel.ListChangedEventArgs)
+        If e.ListChangedType = ComponentModel.ListChangedType.ItemAdded AndAlso Me.Count = _count Then
+            e = New ComponentModel.ListChangedEventArgs(ComponentModel.ListChangedType.ItemChanged, e.NewIndex)
         End If
         _count = Me.Count
         MyBase.OnListChanged(e)

@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 Partial Public Class DigitalClock
 
     ''' <summary>
@@ -10,7 +8,7 @@ Partial Public Class DigitalClock
         Dim g As Graphics = _owner.CreateGraphics
         Dim w As Single
         If _designator = String.Empty Then
-            With CultureInfo.CurrentCulture.DateTimeFormat
+            With Globalization.CultureInfo.CurrentCulture.DateTimeFormat
                 w = Math.Max(g.MeasureString(.AMDesignator, _font).Width, g.MeasureString(.PMDesignator, _font).Width)
             End With
         Else

@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Appends entries to ErrorLog.txt in the user's application-data folder for this program.
 ''' </summary>
@@ -10,7 +8,7 @@ Public NotInheritable Class ErrorLog
 
     Public Shared ReadOnly Property FilePath() As String
         Get
-            Return Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "ErrorLog.txt")
+            Return IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "ErrorLog.txt")
         End Get
     End Property
 
@@ -19,8 +17,8 @@ Public NotInheritable Class ErrorLog
     End Sub
 
     Public Shared Sub EntryToFile(ByVal text As String, ByVal eventType As TraceEventType)
-        Directory.CreateDirectory(Path.GetDirectoryName(FilePath))
-        File.AppendAllText(FilePath, String.Format("{0:u} {1}: {2}{3}", Date.Now, eventType, text, Environment.NewLine))
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(FilePath))
+        IO.File.AppendAllText(FilePath, String.Format("{0:u} {1}: {2}{3}", Date.Now, eventType, text, Environment.NewLine))
     End Sub
 
 End Class

@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-
 Public Class RichTextBoxCtrl
     Inherits RichTextBox
 
@@ -19,7 +17,7 @@ Public Class RichTextBoxCtrl
     ''' Draws the characters from charFrom up to charTo, in their fonts, inside the page's margins,
     ''' line by line, and returns the index of the first character that did not fit.
     ''' </summary>
-    Public Function Print(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As PrintPageEventArgs) As Integer
+    Public Function Print(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As Printing.PrintPageEventArgs) As Integer
         Dim text As String = Me.Text
         Dim area As Rectangle = e.MarginBounds
         Dim selStart As Integer = Me.SelectionStart

@@ -1,6 +1,3 @@
-Imports System.Globalization
-Imports System.Reflection
-
 Public Class DigitTests
 
     Private Shared Function Lit(ByVal owner As Control, ByVal x As Integer, ByVal y As Integer) As Boolean

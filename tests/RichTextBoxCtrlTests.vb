@@ -1,4 +1,3 @@
-Imports System.Drawing.Printing
 
 Public Class RichTextBoxCtrlTests
 

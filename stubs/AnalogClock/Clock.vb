@@ -1,8 +1,6 @@
 ' Stand-in for the outside AnalogClock library (its Clock control and clock elements), which
 ' cannot be had here: a small working replacement with only the members the program calls.
 ' The elements themselves are in Elements.vb.
-Imports System.Collections.ObjectModel
-Imports System.Drawing.Drawing2D
 
 Namespace AnalogClock
 

@@ -1,7 +1,6 @@
 ' Stand-in for the outside AnalogClock library: the clock elements (hands, markers, symbols and
 ' centre) of the replacement Clock control. Each element rebuilds its Path, in control
 ' coordinates, before the clock raises its Painting event and fills it.
-Imports System.Drawing.Drawing2D
 
 Namespace AnalogClock
 
