@@ -1,4 +1,9 @@
 Public Class EventsDataTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAll()
+    End Sub
 
     ''' <summary>
     ''' The database file that EventsForm_Load opens, deleted so that each test starts empty.
@@ -40,6 +45,8 @@ Public Class EventsDataTests
         AddEvent(form, "Once", "Notify", "Dentist")
         AddEvent(form, "Daily", "Execute", "backup.exe")
         SaveAndClose(form)
+        ' Saving refills the clock window's data set from the same database.
+        Assert.Equal(2, DesktopAlarmClock.My.MyProject.Forms.ClockForm.ClockDBDataSet.EventsTB.Count)
 
         form = OpenEventsForm()
         Dim rows As DataRow() = form.ClockDBDataSet.Tables("EventsTB").Select("", "Information")
