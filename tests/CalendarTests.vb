@@ -30,6 +30,8 @@ Public Class CalendarTests
         Next
         Assert.DoesNotContain("OnceFriday", listing)
         Assert.DoesNotContain("TuesdayNote", listing)
+        ' Printing needs a printer, listing or not.
+        Assert.Equal(PrinterSettings.InstalledPrinters.Count > 0, calendar.PrintButton.Enabled)
 
         calendar.EventFilterComboBox.SelectedItem = EventFilter.Notify
         Assert.DoesNotContain("DailyRun", calendar.RichTextBoxCtrl1.Text)
