@@ -9,6 +9,7 @@ Public Class ClockForm
     Private ReadOnly _startTime As Date = Date.Now
     Private _lastMinute As Date
     Private _nextNotify As Date
+    Private _alarmingId As Integer = -1
 
 #Region " Properties "
 
@@ -25,14 +26,18 @@ Public Class ClockForm
     End Property
 
     ''' <summary>
-    ''' The alarming event is the one EventsForm shows in orange, so "I got it!" there ends it.
+    ''' The alarming event, handed to an open Events window, which shows it in orange, so
+    ''' "I got it!" there ends it.
     ''' </summary>
     Public Property AlarmingId() As Integer
         Get
-            Return EventsForm.AlarmingId
+            Return _alarmingId
         End Get
         Set(ByVal value As Integer)
-            EventsForm.AlarmingId = value
+            _alarmingId = value
+            For Each form In Application.OpenForms.OfType(Of EventsForm)()
+                form.AlarmingId = value
+            Next
         End Set
     End Property
 
@@ -721,6 +726,11 @@ Public Class ClockForm
 #Region " Start "
 
     Private Sub ClockForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        ' Every setting takes its own value, as the properties below do, so that each save writes
+        ' it (Mono writes a setting that was only read from its default as empty, or throws).
+        For Each setting As Configuration.SettingsProperty In My.Settings.Properties
+            My.Settings(setting.Name) = My.Settings(setting.Name)
+        Next
         FillDataSet()
         Me.Location = My.Settings.ClockLocation
         Me.AlarmInterval = Me.AlarmInterval
@@ -791,7 +801,7 @@ Public Class ClockForm
         _characters = New AgentCharacterReadOnlyCollection()
         _character = _characters.CurrentCharacter
         AddHandler _characters.AgentCharacterFileChanged, AddressOf Characters_AgentCharacterFileChanged
-        _lastMinute = MinuteOf(Clock1.Value)
+        _lastMinute = MinuteOf(_startTime)
         Timer1.Start()
     End Sub
 
@@ -1047,14 +1057,20 @@ Public Class ClockForm
 
     ''' <summary>
     ''' The calendar closes with Yes or No when it has set the Events window's view; Yes asks for
-    ''' the same values for every selected day.
+    ''' the same values for every selected day. The Events window applies a view when it loads, so
+    ''' an open one closes first, through its own save prompt, and is shown again.
     ''' </summary>
     Private Sub CalendarMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CalendarMenuItem.Click
+        Dim open As EventsForm = Application.OpenForms.OfType(Of EventsForm)().FirstOrDefault()
+        If open IsNot Nothing Then
+            open.Close()
+            If Not open.IsDisposed Then Return
+        End If
         Dim result As DialogResult
         Using dialog As New CalendarDialog()
             result = dialog.ShowDialog(Me)
         End Using
-        If result = DialogResult.Yes OrElse result = DialogResult.No Then
+        If result = DialogResult.Yes OrElse result = DialogResult.No OrElse open IsNot Nothing Then
             EventsForm.ShowEventsInputForm = (result = DialogResult.Yes)
             EventsMenuItem.PerformClick()
         End If
@@ -1125,13 +1141,14 @@ Public Class ClockForm
 
     ''' <summary>
     ''' An active event is due when its time less Hours:Minutes falls on the given minute;
-    ''' AfterStart events are due Hours:Minutes after the program started.
+    ''' AfterStart events are due at the first new minute once Hours:Minutes have passed since
+    ''' the program started.
     ''' </summary>
     Friend Shared Function IsDue(ByVal row As ClockDBDataSet.EventsTBRow, ByVal minute As Date, ByVal startTime As Date) As Boolean
         If row.IsActiveNull OrElse Not row.Active Then Return False
         Dim ahead As New TimeSpan(row.Hours, row.Minutes, 0)
         Dim alarm = CType([Enum].Parse(GetType(AlarmType), row.Alarm), AlarmType)
-        If alarm = AlarmType.AfterStart Then Return MinuteOf(startTime + ahead) = minute
+        If alarm = AlarmType.AfterStart Then Return MinuteOf(startTime + ahead).AddMinutes(1) = minute
         Dim eventTime As Date = minute + ahead
         If eventTime.Hour <> row.Time.Hour OrElse eventTime.Minute <> row.Time.Minute Then Return False
         Select Case alarm
@@ -1178,6 +1195,7 @@ Public Class ClockForm
 
     Private Sub ShowAlarmingEvent()
         EventsForm.View = ViewTypes.Alarming
+        EventsForm.AlarmingId = AlarmingId
         EventsMenuItem.PerformClick()
     End Sub
 

@@ -18,7 +18,7 @@ Public NotInheritable Class ErrorLog
 
     Public Shared Sub EntryToFile(ByVal text As String, ByVal eventType As TraceEventType)
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(FilePath))
-        IO.File.AppendAllText(FilePath, String.Format("{0:u} {1}: {2}{3}", Date.Now, eventType, text, Environment.NewLine))
+        IO.File.AppendAllText(FilePath, String.Format("{0:u} {1}: {2}{3}", Date.UtcNow, eventType, text, Environment.NewLine))
     End Sub
 
 End Class

@@ -540,7 +540,7 @@ Public Class EventsForm
         Me.IGotItButton.Visible = False
         Me.ToolStripSeparator2.Visible = Me.IGotItButton.Visible
         ' Clears the alarming highlight while the row still exists.
-        Me.AlarmingId = -1
+        ClockForm.AlarmingId = -1
         ' A one-time event is deleted once acknowledged. Other types are only deactivated, and
         ' editing a schedule cell activates them again.
         If alarm = AlarmType.Once Then

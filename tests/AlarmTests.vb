@@ -19,7 +19,14 @@ Public Class AlarmTests
         Assert.False(ClockForm.IsDue(Row(AlarmType.Weekends, saturday), monday, Date.MinValue))
         Assert.True(ClockForm.IsDue(Row(AlarmType.Mondays, saturday), monday, Date.MinValue))
         Assert.False(ClockForm.IsDue(Row(AlarmType.Saturdays, saturday), monday, Date.MinValue))
-        Assert.True(ClockForm.IsDue(Row(AlarmType.AfterStart, saturday, 5), saturday.AddMinutes(5), saturday.AddSeconds(20)))
+    End Sub
+
+    <Fact>
+    Public Sub AfterStartFiresOnceItsTimeHasPassed()
+        Dim start As New Date(2026, 12, 19, 7, 30, 20)
+        Assert.True(ClockForm.IsDue(Row(AlarmType.AfterStart, start, 0), start.Date.AddHours(7).AddMinutes(31), start))
+        Assert.False(ClockForm.IsDue(Row(AlarmType.AfterStart, start, 5), start.Date.AddHours(7).AddMinutes(35), start))
+        Assert.True(ClockForm.IsDue(Row(AlarmType.AfterStart, start, 5), start.Date.AddHours(7).AddMinutes(36), start))
     End Sub
 
     <Fact>
@@ -67,9 +74,14 @@ Public Class AlarmActionTests
         _clock.RaiseAlarm(row)
         Assert.Equal(id, _clock.AlarmingId)
 
+        ' A double-click on the character opens the Events window on the alarming event; closed
+        ' without "I got it!", the alarm stays raised, and the next double-click shows it again.
+        Dim doubleClick = GetType(AgentCharacter).GetMethod("OnAgentCharacterDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        doubleClick.Invoke(_clock.Character, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+        DesktopAlarmClock.My.MyProject.Forms.EventsForm.Close()
+        Assert.Equal(id, _clock.AlarmingId)
+        doubleClick.Invoke(_clock.Character, {New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
         Dim events = DesktopAlarmClock.My.MyProject.Forms.EventsForm
-        events.View = ViewTypes.Alarming
-        _clock.EventsMenuItem.PerformClick()
         Assert.Equal(ViewTypes.Alarming, events.ColoredEvents.GetEvent(id).ViewType)
         events.IGotItButton.PerformClick()
         Assert.Equal(-1, _clock.AlarmingId)

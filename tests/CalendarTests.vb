@@ -39,7 +39,8 @@ Public Class CalendarTests
     End Sub
 
     <Fact>
-    Public Sub AddEventsOnADayOpensEventsWithANewRow()
+    Public Sub AddEventsOnADayShowsTheOpenEventsWindowWithANewRow()
+        _clock.EventsMenuItem.PerformClick()
         WhenShown(Of CalendarDialog)(Sub(dialog)
                                          dialog.MonthCalendar1.SetDate(Saturday)
                                          dialog.AddEventsMenuItem.PerformClick()

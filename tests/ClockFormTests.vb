@@ -28,6 +28,17 @@ Public Class ClockFormTests
     End Sub
 
     <Fact>
+    Public Sub SettingsSavedAfterTheStartKeepTheirValues()
+        ' The test command gives each run a new settings folder, so these are still the defaults.
+        Dim settings = DesktopAlarmClock.My.MySettings.Default
+        settings.Save()
+        settings.Reload()
+        Assert.Equal(Keys.Control Or Keys.D, settings.HotkeySayTime)
+        Assert.Equal("Today is", settings.TodayAgent)
+        Assert.Equal(Color.Lime, settings.DigitalTimeColor)
+    End Sub
+
+    <Fact>
     Public Sub OptionsLoadsTheClockValues()
         _clock.HourWidth = 5
         _clock.BigMarkersView = BigMarkerView.Odds
