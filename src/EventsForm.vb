@@ -167,6 +167,14 @@ Public Class EventsForm
 
     End Sub
 
+    ''' <summary>
+    ''' Pushes the grid's pending edit into its row, as Validate does on Windows (Mono's
+    ''' ContainerControl.Validate is not implemented).
+    ''' </summary>
+    Public Shadows Function Validate() As Boolean
+        Return Me.EventsTBDataGridView.EndEdit()
+    End Function
+
     Private Sub EventsForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         _view = ViewTypes.None
     End Sub

@@ -140,4 +140,36 @@ Public Class EventsDataTests
         form.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub PickerStepsChangeOnlyTheirRowAndSaveWritesTheEditInProgress()
+        DeleteDatabase()
+        Dim form As EventsForm = OpenEventsForm()
+        For Each eventHour In {18, 10, 16}
+            AddEvent(form, "Once", "Notify", "At " & eventHour).Time = Date.Today.AddHours(eventHour)
+        Next
+        form.EventsTBBindingNavigatorSaveItem.PerformClick()
+        Dim grid As DataGridView = form.EventsTBDataGridView
+        Dim stepTime = Sub(rowIndex As Integer, steps As Integer)
+                           grid.CurrentCell = grid.Rows(rowIndex).Cells("TimeColumn")
+                           grid.BeginEdit(True)
+                           Dim picker As DateTimePicker = grid.EditingControl
+                           For i As Integer = 1 To Math.Abs(steps)
+                               picker.Value = picker.Value.AddHours(Math.Sign(steps))
+                           Next
+                       End Sub
+        ' The last row, 18:00, steps down past 16:00; the first row, 10:00, is still being
+        ' edited when Save is pressed.
+        stepTime(2, -3)
+        stepTime(0, 1)
+        form.EventsTBBindingNavigatorSaveItem.PerformClick()
+        form.Dispose()
+
+        form = OpenEventsForm()
+        Dim hours = form.ClockDBDataSet.EventsTB.ToDictionary(Function(row) row.Information, Function(row) row.Time.Hour)
+        Assert.Equal(15, hours("At 18"))
+        Assert.Equal(11, hours("At 10"))
+        Assert.Equal(16, hours("At 16"))
+        form.Dispose()
+    End Sub
+
 End Class
