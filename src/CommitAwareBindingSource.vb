@@ -13,6 +13,16 @@ Public Class CommitAwareBindingSource
         MyBase.New(container)
     End Sub
 
+    ''' <summary>
+    ''' Moves to the new item, as the BindingSource does on Windows (Mono's stays where it was), so
+    ''' that EndEdit commits it.
+    ''' </summary>
+    Public Overrides Function AddNew() As Object
+        Dim item As Object = MyBase.AddNew()
+        Me.Position = Me.IndexOf(item)
+        Return item
+    End Function
+
     Protected Overrides Sub OnListChanged(ByVal e As ComponentModel.ListChangedEventArgs)
         If e.ListChangedType = ComponentModel.ListChangedType.ItemAdded AndAlso Me.Count = _count Then
             e = New ComponentModel.ListChangedEventArgs(ComponentModel.ListChangedType.ItemChanged, e.NewIndex)

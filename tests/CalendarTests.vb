@@ -40,6 +40,8 @@ Public Class CalendarTests
 
     <Fact>
     Public Sub AddEventsOnADayShowsTheOpenEventsWindowWithANewRow()
+        AddEvent(AlarmType.Once, EventType.Notify, "Stored", Saturday.AddDays(7))
+        _clock.EventsTBTableAdapter.Update(_clock.ClockDBDataSet.EventsTB)
         _clock.EventsMenuItem.PerformClick()
         WhenShown(Of CalendarDialog)(Sub(dialog)
                                          dialog.MonthCalendar1.SetDate(Saturday)
@@ -49,7 +51,7 @@ Public Class CalendarTests
         Dim events = DesktopAlarmClock.My.MyProject.Forms.EventsForm
         Assert.True(events.Visible)
         Dim added = CType(CType(events.EventsTBBindingSource.Current, DataRowView).Row, ClockDBDataSet.EventsTBRow)
-        Assert.Equal(1, events.EventsTBBindingSource.Count)
+        Assert.Equal(2, events.ClockDBDataSet.EventsTB.Count)
         Assert.Equal(Saturday, added.OnceDate)
         Assert.Equal(ViewTypes.Add, events.ColoredEvents.GetEvent(added.Id).ViewType)
     End Sub
