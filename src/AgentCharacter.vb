@@ -218,7 +218,7 @@ Public Class AgentCharacter
 			' this post is interesting:
 			' http://forums.asp.net/t/1040008.aspx
 
-			If curSys < "6" Then
+			If New Version(curSys).Major < 6 Then
 				' previous to Vista, in Windows XP the text balloon is correctly positioned on screen
 				_agentCharacter.Balloon.Style = 1
 			Else

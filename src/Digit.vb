@@ -420,8 +420,8 @@ Partial Public Class Digit
 
     ' IDisposable
     Protected Overridable Sub Dispose(ByVal disposing As Boolean)
-        ' The paths and the brush are released only when disposing is True, which happens
-        ' through Dispose(). The flag makes any later call do nothing.
+        ' The paths and the brush are released, and the owner let go, only when disposing is True,
+        ' which happens through Dispose(). The flag makes any later call do nothing.
         If Not Me.disposedValue Then
             If disposing Then
                 _top.Dispose()
@@ -432,6 +432,8 @@ Partial Public Class Digit
                 _bottomLeft.Dispose()
                 _bottom.Dispose()
                 _brush.Dispose()
+                ' Detaches the Paint handler, so the owner no longer fills what was released.
+                _owner = Nothing
             End If
         End If
         Me.disposedValue = True

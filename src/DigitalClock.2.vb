@@ -18,4 +18,16 @@ Partial Public Class DigitalClock
         _designatorBounds = New Rectangle(CInt(_lastDigit.Bounds.Right + _lastDigit.ElementsWidth), _lastDigit.Bounds.Y, CInt(Math.Ceiling(w)), _lastDigit.Bounds.Height)
     End Sub
 
+    ''' <summary>
+    ''' Places the digits after a change of their size, by the spacing rule of the Location setter.
+    ''' </summary>
+    Private Sub PlaceDigits()
+        Dim offset As Integer = (3 * _elementsWidth) + 1
+        _h2.Location = New Point(_h1.Bounds.Right + _elementsWidth, _location.Y)
+        _m1.Location = New Point(_h2.Bounds.Right + offset, _location.Y)
+        _m2.Location = New Point(_m1.Bounds.Right + _elementsWidth, _location.Y)
+        _s1.Location = New Point(_m2.Bounds.Right + offset, _location.Y)
+        _s2.Location = New Point(_s1.Bounds.Right + _elementsWidth, _location.Y)
+    End Sub
+
 End Class

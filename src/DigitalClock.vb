@@ -74,8 +74,9 @@ Partial Public Class DigitalClock
             Return _font
         End Get
         Set(ByVal value As Font)
-            ' The class owns the font: the replaced font is disposed here and the current one in
-            ' Dispose. Callers must not use a font after handing it over.
+            ' The class owns the font: the replaced font, or a handed-over font equal to the current
+            ' one, is disposed here and the current one in Dispose. Callers must not use a font
+            ' after handing it over.
             If Not _font.Equals(value) Then
                 _font.Dispose()
                 _font = value
@@ -87,6 +88,8 @@ Partial Public Class DigitalClock
                     _owner.Update()
                 End If
                 OnFontChanged(New EventArgs)
+            ElseIf value IsNot _font Then
+                value.Dispose()
             End If
         End Set
     End Property
@@ -125,6 +128,7 @@ Partial Public Class DigitalClock
                 _m2.Height = value
                 _s1.Height = value
                 _s2.Height = value
+                PlaceDigits()
                 SetDesignatorBounds()
                 OnHeightChanged(New EventArgs)
             End If
@@ -143,6 +147,7 @@ Partial Public Class DigitalClock
                 _m2.ElementsWidth = value
                 _s1.ElementsWidth = value
                 _s2.ElementsWidth = value
+                PlaceDigits()
                 SetDesignatorBounds()
                 OnElementsWidthChanged(New EventArgs)
             End If
@@ -368,6 +373,8 @@ Partial Public Class DigitalClock
                 _s2.Dispose()
                 ' This disposes the font passed to the constructor or to the Font setter.
                 _font.Dispose()
+                ' Detaches the Paint handler, so the owner no longer draws with what was released.
+                _owner = Nothing
             End If
         End If
         Me.disposedValue = True

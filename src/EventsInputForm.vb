@@ -125,7 +125,7 @@ Public Class EventsInputForm
         End Try
 
         VerbsComboBox.Items.Clear()
-        If verbs.Length > 0 Then
+        If verbs.Length > 0 AndAlso FileSelectButton.Enabled Then
             ' Arguments can only be picked for .exe paths.
             ArgumentsSelelctButton.Enabled = RemindingNoteTextBox.Text.EndsWith(".exe", StringComparison.OrdinalIgnoreCase)
             ' A blank first item means no verb, and index 0 selects it by default.

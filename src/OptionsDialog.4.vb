@@ -602,6 +602,7 @@ Partial Public Class OptionsDialog
         If dialog.ShowDialog(Me) = DialogResult.OK Then
             hotkeyLabel.Hotkey = dialog.Hotkey
         End If
+        dialog.Dispose()
     End Sub
 
 

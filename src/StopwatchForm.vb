@@ -143,9 +143,8 @@ Public Class StopwatchForm
     Private Sub StartButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartButton.Click
         ' Clicks while the stopwatch is running are ignored.
         If Not sw.IsRunning Then
-            ' StartNew replaces the previous instance, so Start after Stop counts again from zero
-            ' instead of resuming.
-            sw = Stopwatch.StartNew
+            ' Start after Stop resumes from the elapsed time; only Reset counts again from zero.
+            sw.Start()
             Timer1.Start()
         End If
     End Sub
@@ -156,12 +155,12 @@ Public Class StopwatchForm
     End Sub
 
     Private Sub ResetButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetButton.Click
-        ' Only the display is cleared, and sw keeps its elapsed time. That does not matter,
-        ' because Start always creates a new stopwatch.
+        ' The elapsed time is cleared with the display, so the next Start counts from zero.
         If sw.IsRunning Then
             sw.Stop()
             Timer1.Stop()
         End If
+        sw.Reset()
         _h1.Value = 0
         _h2.Value = 0
         _m1.Value = 0

@@ -19,8 +19,18 @@ Public Class ClockFormsTests
             Assert.True(stopped > 0)
             Pump(100)
             Assert.Equal(stopped, Shown(f))
+            ' Start after Stop goes on from the time shown.
+            f.StartButton.PerformClick()
+            Pump(300)
+            f.StopButton.PerformClick()
+            Assert.True(Shown(f) > stopped + 150)
             f.ResetButton.PerformClick()
             Assert.Equal(0, Shown(f))
+            ' After Reset, Start counts from zero.
+            f.StartButton.PerformClick()
+            Pump(100)
+            f.StopButton.PerformClick()
+            Assert.True(Shown(f) < stopped)
         End Using
     End Sub
 

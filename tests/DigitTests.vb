@@ -23,6 +23,9 @@ Public Class DigitTests
         d.Value = 8
         Assert.True(Lit(p, 3, 16))
         Assert.True(Lit(p, 16, 30))
+        ' A disposed digit is no longer drawn by its owner.
+        d.Dispose()
+        Assert.False(Lit(p, 3, 16))
     End Sub
 
     <Fact>
@@ -38,7 +41,8 @@ Public Class DigitTests
         Dim old As CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
         Try
-            Dim c As New DigitalClock(New Panel, Color.Lime, New Point(0, 0), 20, 2, 0.5, TimeFormat.ShortTime, New Font(FontFamily.GenericSansSerif, 7.5))
+            Dim owner As New Panel
+            Dim c As New DigitalClock(owner, Color.Lime, New Point(0, 0), 20, 2, 0.5, TimeFormat.ShortTime, New Font(FontFamily.GenericSansSerif, 7.5))
             c.Value = New Date(2020, 1, 1, 23, 5, 0)
             Dim shown As String = ""
             For Each name As String In {"_h1", "_h2", "_m1", "_m2"}
@@ -46,6 +50,14 @@ Public Class DigitTests
             Next
             Assert.Equal("1105", shown)
             Assert.Equal("PM", Field(c, "_designator"))
+            ' Wider segments move the digits apart by the same spacing rule.
+            c.ElementsWidth = 4
+            Dim h2 = CType(Field(c, "_h2"), Digit)
+            Assert.Equal(CType(Field(c, "_h1"), Digit).Bounds.Right + 4, h2.Location.X)
+            Assert.Equal(h2.Bounds.Right + 13, CType(Field(c, "_m1"), Digit).Location.X)
+            ' A disposed clock is no longer drawn by its owner.
+            c.Dispose()
+            owner.DrawToBitmap(New Bitmap(owner.Width, owner.Height), owner.ClientRectangle)
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = old
         End Try
