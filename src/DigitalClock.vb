@@ -259,42 +259,42 @@ Partial Public Class DigitalClock
         Dim t As TimeSpan = _value.TimeOfDay
         ' Seconds digits are updated only in LongTime; in ShortTime they keep their last values.
         If _format = TimeFormat.LongTime Then
-            Dim k As Integer = t.Seconds
-            If k < 10 Then
+            Dim seconds As Integer = t.Seconds
+            If seconds < 10 Then
                 _s1.Value = 0
-                _s2.Value = k
+                _s2.Value = seconds
             Else
                 ' Invariant culture gives plain ASCII digits, so each character converts with
                 ' CInt. For example, 47 becomes "47", so s1 = 4 and s2 = 7.
-                v = k.ToString(CultureInfo.InvariantCulture)
+                v = seconds.ToString(CultureInfo.InvariantCulture)
                 _s1.Value = CInt(v.Substring(0, 1))
                 _s2.Value = CInt(v.Substring(1, 1))
             End If
         End If
-        Dim j As Integer = t.Minutes
-        If j < 10 Then
+        Dim minutes As Integer = t.Minutes
+        If minutes < 10 Then
             _m1.Value = 0
-            _m2.Value = j
+            _m2.Value = minutes
         Else
-            v = j.ToString(CultureInfo.InvariantCulture)
+            v = minutes.ToString(CultureInfo.InvariantCulture)
             _m1.Value = CInt(v.Substring(0, 1))
             _m2.Value = CInt(v.Substring(1, 1))
         End If
-        Dim i As Integer = t.Hours
+        Dim hours As Integer = t.Hours
         ' This is the 12-hour conversion: 0 becomes 12 and 13 to 23 become 1 to 11, so 23:05 shows
         ' as 11:05. Hour 12 is left as 12.
         If _designator <> String.Empty Then
-            If i = 0 Then
-                i = 12
-            ElseIf i > 12 Then
-                i -= 12
+            If hours = 0 Then
+                hours = 12
+            ElseIf hours > 12 Then
+                hours -= 12
             End If
         End If
-        If i < 10 Then
+        If hours < 10 Then
             _h1.Value = 0
-            _h2.Value = i
+            _h2.Value = hours
         Else
-            v = i.ToString(CultureInfo.InvariantCulture)
+            v = hours.ToString(CultureInfo.InvariantCulture)
             _h1.Value = CInt(v.Substring(0, 1))
             _h2.Value = CInt(v.Substring(1, 1))
         End If

@@ -66,15 +66,15 @@ Public Class ProcessData
 
 	Private Sub _worker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles _worker.DoWork
 		If e.Argument.GetType() Is GetType(ProcessData) Then
-			Dim args As ProcessData = DirectCast(e.Argument, ProcessData)
+			Dim data As ProcessData = DirectCast(e.Argument, ProcessData)
 			' VB compares Nothing equal to String.Empty, so a null path is skipped as well.
-			If args.Path <> String.Empty Then
+			If data.Path <> String.Empty Then
 				Dim proc As New Process()
 				Dim sysDir As String = Environment.GetFolderPath(Environment.SpecialFolder.System)
 				Try
-					proc.StartInfo.FileName = args._path
-					proc.StartInfo.Arguments = args._args
-					proc.StartInfo.Verb = args._verb
+					proc.StartInfo.FileName = data._path
+					proc.StartInfo.Arguments = data._args
+					proc.StartInfo.Verb = data._verb
 					' The process starts in the system folder, not the application's folder.
 					proc.StartInfo.WorkingDirectory = sysDir
 					proc.Start()
@@ -85,20 +85,20 @@ Public Class ProcessData
 					msg.AppendLine(ex.Message)
 
 					' Only non-empty parts are listed, each under its own heading.
-					If args._path <> String.Empty Then
+					If data._path <> String.Empty Then
 						msg.AppendLine()
 						msg.AppendLine("File:")
-						msg.AppendLine(args._path)
+						msg.AppendLine(data._path)
 					End If
-					If args._args <> String.Empty Then
+					If data._args <> String.Empty Then
 						msg.AppendLine()
 						msg.AppendLine("Arguments:")
-						msg.AppendLine(args._args)
+						msg.AppendLine(data._args)
 					End If
-					If args._verb <> String.Empty Then
+					If data._verb <> String.Empty Then
 						msg.AppendLine()
 						msg.AppendLine("Verb:")
-						msg.AppendLine(args._verb)
+						msg.AppendLine(data._verb)
 					End If
 
 					' The exception is logged as Error and the launch details as Information.

@@ -7,7 +7,7 @@ Public Class ScheduledEventCollection
 
 		' Returns the first match, so later duplicates are never found. Returns Nothing when none
 		' match.
-		For Each element As ScheduledEvent In Linq.Enumerable.ToArray(Of ScheduledEvent)(Me)
+		For Each element As ScheduledEvent In Me
 			If element.Id = id Then
 				Return element
 			End If

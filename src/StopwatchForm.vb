@@ -19,28 +19,28 @@ Public Class StopwatchForm
         Timer1.Enabled = False
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub StopwatchForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Dim color As Color
         Dim height As Single = 60
-        Dim blockWith As Single
-        Dim dotWidth As Single
+        Dim blockWidth As Single
+        Dim elementsGap As Single
         color = My.Settings.DigitalTimeColor
         ' With a height of 60, a block is 6. Digits within a group sit 6 apart and groups sit 19
         ' apart (3*6+1), which leaves room for the separators drawn in Panel1_Paint.
-        blockWith = height / 10.0F
-        dotWidth = 1
-        Dim distMinutes As Integer = CInt(blockWith)
-        Dim distSeconds As Integer = CInt(3 * blockWith + 1)
-        _h1 = New Digit(Panel1, "h1", color, New Point(20, 20), height, blockWith, dotWidth, True)
-        _h2 = New Digit(Panel1, "h2", color, New Point(_h1.Bounds.Right + distMinutes, _h1.Location.Y), height, blockWith, dotWidth)
-        _m1 = New Digit(Panel1, "m1", color, New Point(_h2.Bounds.Right + distSeconds, _h2.Location.Y), height, blockWith, dotWidth)
-        _m2 = New Digit(Panel1, "m2", color, New Point(_m1.Bounds.Right + distMinutes, _m1.Location.Y), height, blockWith, dotWidth)
-        _s1 = New Digit(Panel1, "s1", color, New Point(_m2.Bounds.Right + distSeconds, _m2.Location.Y), height, blockWith, dotWidth)
-        _s2 = New Digit(Panel1, "s2", color, New Point(_s1.Bounds.Right + distMinutes, _s1.Location.Y), height, blockWith, dotWidth)
-        _ms1 = New Digit(Panel1, "ms1", color, New Point(_s2.Bounds.Right + distSeconds, _s2.Location.Y), height, blockWith, dotWidth)
-        _ms2 = New Digit(Panel1, "ms2", color, New Point(_ms1.Bounds.Right + distMinutes, _ms1.Location.Y), height, blockWith, dotWidth)
-        _ms3 = New Digit(Panel1, "ms3", color, New Point(_ms2.Bounds.Right + distMinutes, _ms2.Location.Y), height, blockWith, dotWidth)
+        blockWidth = height / 10.0F
+        elementsGap = 1
+        Dim digitSpacing As Integer = CInt(blockWidth)
+        Dim groupSpacing As Integer = CInt(3 * blockWidth + 1)
+        _h1 = New Digit(Panel1, "h1", color, New Point(20, 20), height, blockWidth, elementsGap, True)
+        _h2 = New Digit(Panel1, "h2", color, New Point(_h1.Bounds.Right + digitSpacing, _h1.Location.Y), height, blockWidth, elementsGap)
+        _m1 = New Digit(Panel1, "m1", color, New Point(_h2.Bounds.Right + groupSpacing, _h2.Location.Y), height, blockWidth, elementsGap)
+        _m2 = New Digit(Panel1, "m2", color, New Point(_m1.Bounds.Right + digitSpacing, _m1.Location.Y), height, blockWidth, elementsGap)
+        _s1 = New Digit(Panel1, "s1", color, New Point(_m2.Bounds.Right + groupSpacing, _m2.Location.Y), height, blockWidth, elementsGap)
+        _s2 = New Digit(Panel1, "s2", color, New Point(_s1.Bounds.Right + digitSpacing, _s1.Location.Y), height, blockWidth, elementsGap)
+        _ms1 = New Digit(Panel1, "ms1", color, New Point(_s2.Bounds.Right + groupSpacing, _s2.Location.Y), height, blockWidth, elementsGap)
+        _ms2 = New Digit(Panel1, "ms2", color, New Point(_ms1.Bounds.Right + digitSpacing, _ms1.Location.Y), height, blockWidth, elementsGap)
+        _ms3 = New Digit(Panel1, "ms3", color, New Point(_ms2.Bounds.Right + digitSpacing, _ms2.Location.Y), height, blockWidth, elementsGap)
         ' The buttons use the same settings colour as the digits.
         ResetButton.ForeColor = color
         StopButton.ForeColor = color
@@ -83,24 +83,24 @@ Public Class StopwatchForm
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim hour As Integer
         Dim min As Integer
-        Dim milsec As Integer
+        Dim milliseconds As Integer
         Dim sec As Integer
         Dim numToDigit As String
 
         ' Milliseconds is 0 to 999 and is split into three digits through its invariant-culture
         ' text. For example, 47 gives "47", so ms1=0, ms2=4 and ms3=7.
-        milsec = sw.Elapsed.Milliseconds
-        If milsec < 10 Then
+        milliseconds = sw.Elapsed.Milliseconds
+        If milliseconds < 10 Then
             _ms1.Value = 0
             _ms2.Value = 0
-            _ms3.Value = milsec
-        ElseIf milsec < 100 Then
-            numToDigit = milsec.ToString(Globalization.CultureInfo.InvariantCulture)
+            _ms3.Value = milliseconds
+        ElseIf milliseconds < 100 Then
+            numToDigit = milliseconds.ToString(Globalization.CultureInfo.InvariantCulture)
             _ms1.Value = 0
             _ms2.Value = CInt(numToDigit.Substring(0, 1))
             _ms3.Value = CInt(numToDigit.Substring(1, 1))
         Else
-            numToDigit = milsec.ToString(Globalization.CultureInfo.InvariantCulture)
+            numToDigit = milliseconds.ToString(Globalization.CultureInfo.InvariantCulture)
             _ms1.Value = CInt(numToDigit.Substring(0, 1))
             _ms2.Value = CInt(numToDigit.Substring(1, 1))
             _ms3.Value = CInt(numToDigit.Substring(2, 1))

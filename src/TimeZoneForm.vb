@@ -54,13 +54,13 @@ Public Class TimeZoneForm
         Else
             Dim multipleRules As Boolean = False
             Dim ruleNumber As Integer = 0
-            Dim delta As String = ""
+            Dim indent As String = ""
             sb.AppendFormat("{0} Adjustment rules", timeZone.StandardName)
             If adjustmentRules.Length > 1 Then
                 multipleRules = True
                 ' With more than one rule, each rule's lines are indented three extra spaces under
                 ' its number.
-                delta = "   "
+                indent = "   "
             End If
             Dim daylightStart As TimeZoneInfo.TransitionTime
             Dim daylightEnd As TimeZoneInfo.TransitionTime
@@ -72,17 +72,17 @@ Public Class TimeZoneForm
                     ruleNumber += 1
                 End If
                 sb.AppendLine()
-                sb.AppendFormat("{0}   Start Date: {1:D}", delta, adjustmentRule.DateStart)
+                sb.AppendFormat("{0}   Start Date: {1:D}", indent, adjustmentRule.DateStart)
                 sb.AppendLine()
-                sb.AppendFormat("{0}   End Date: {1:D}", delta, adjustmentRule.DateEnd)
+                sb.AppendFormat("{0}   End Date: {1:D}", indent, adjustmentRule.DateEnd)
                 sb.AppendLine()
                 ' A one hour delta prints "1:00 hours"; D2 pads the minutes, so a 30 minute delta
                 ' prints "0:30 hours".
-                sb.AppendFormat(CultureInfo.InvariantCulture, "{0}   Time Change: {1}{2}{3:D2} hours", delta, adjustmentRule.DaylightDelta.Hours, delimiter, adjustmentRule.DaylightDelta.Minutes)
+                sb.AppendFormat(CultureInfo.InvariantCulture, "{0}   Time Change: {1}{2}{3:D2} hours", indent, adjustmentRule.DaylightDelta.Hours, delimiter, adjustmentRule.DaylightDelta.Minutes)
 
                 daylightStart = adjustmentRule.DaylightTransitionStart
                 sb.AppendLine()
-                sb.AppendFormat("{0}   Annual Start: ", delta)
+                sb.AppendFormat("{0}   Annual Start: ", indent)
                 ' Fixed rules use Month and Day; floating rules use Week and DayOfWeek instead.
                 If daylightStart.IsFixedDateRule Then
                     sb.AppendFormat("On {0} {1} at {2:t}", MonthName(daylightStart.Month), daylightStart.Day, daylightStart.TimeOfDay)
@@ -92,7 +92,7 @@ Public Class TimeZoneForm
 
                 daylightEnd = adjustmentRule.DaylightTransitionEnd
                 sb.AppendLine()
-                sb.AppendFormat("{0}   Annual End: ", delta)
+                sb.AppendFormat("{0}   Annual End: ", indent)
                 If daylightEnd.IsFixedDateRule Then
                     sb.AppendFormat("On {0} {1} at {2:t}", MonthName(daylightEnd.Month), daylightEnd.Day, daylightEnd.TimeOfDay)
                 Else

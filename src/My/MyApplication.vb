@@ -1,4 +1,3 @@
-Imports System.Runtime.CompilerServices
 Imports System.Text
 
 
@@ -11,18 +10,16 @@ Partial Friend Class MyApplication
                 Handles Me.UnhandledException
 
         Try
-            If True Then
-                Dim msg As New StringBuilder
+            Dim msg As New StringBuilder
 
-                msg.AppendLine("Unhandled exception accrued in the application!")
-                msg.AppendLine("The application will exit. We are sorry for the inconvenience!")
-                msg.AppendLine()
-                msg.Append(e.Exception.Message)
-                MessageBox.Show(msg.ToString(), My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            msg.AppendLine("Unhandled exception accrued in the application!")
+            msg.AppendLine("The application will exit. We are sorry for the inconvenience!")
+            msg.AppendLine()
+            msg.Append(e.Exception.Message)
+            MessageBox.Show(msg.ToString(), My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
-                ' The log is written only after the user dismisses the message box.
-                ErrorLog.ExceptionToFile(e.Exception, TraceEventType.Critical)
-            End If
+            ' The log is written only after the user dismisses the message box.
+            ErrorLog.ExceptionToFile(e.Exception, TraceEventType.Critical)
         Finally
             ' Set in Finally so the application still exits even when showing the message or
             ' writing the log throws.
