@@ -961,7 +961,7 @@ Public Class ClockForm
         ClockSize = dialog.ClockSize
         Location = dialog.ClockLocation
         ClockTransparency = dialog.ClockTransparencyUpDown.Value
-        My.Settings.DigitalTimeColor = dialog.DigigalTimeColorButton.BackColor
+        My.Settings.DigitalTimeColor = dialog.DigitalTimeColorButton.BackColor
 
         HandsMotion = dialog.HandsMotionComboBox.SelectedItem
         HandsStyle = dialog.HandsStyleComboBox.SelectedItem

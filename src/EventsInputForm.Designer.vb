@@ -35,7 +35,7 @@ Partial Class EventsInputForm
         Me.VerbsComboBox = New System.Windows.Forms.ComboBox
         Me.GroupBox3 = New System.Windows.Forms.GroupBox
         Me.ArgumentsTextBox = New System.Windows.Forms.TextBox
-        Me.ArgumentsSelelctButton = New System.Windows.Forms.Button
+        Me.ArgumentsSelectButton = New System.Windows.Forms.Button
         Me.Label5 = New System.Windows.Forms.Label
         Me.EventsTypeComboBox = New System.Windows.Forms.ComboBox
         Me.Label1 = New System.Windows.Forms.Label
@@ -199,7 +199,7 @@ Partial Class EventsInputForm
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.GroupBox3.Controls.Add(Me.ArgumentsTextBox)
-        Me.GroupBox3.Controls.Add(Me.ArgumentsSelelctButton)
+        Me.GroupBox3.Controls.Add(Me.ArgumentsSelectButton)
         Me.GroupBox3.Location = New System.Drawing.Point(3, 164)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(409, 155)
@@ -223,17 +223,17 @@ Partial Class EventsInputForm
         Me.ArgumentsTextBox.Size = New System.Drawing.Size(397, 110)
         Me.ArgumentsTextBox.TabIndex = 9
         '
-        'ArgumentsSelelctButton
+        'ArgumentsSelectButton
         '
-        Me.ArgumentsSelelctButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.HelpProvider1.SetHelpString(Me.ArgumentsSelelctButton, "Select arguments.")
-        Me.ArgumentsSelelctButton.Image = CType(resources.GetObject("ArgumentsSelelctButton.Image"), System.Drawing.Image)
-        Me.ArgumentsSelelctButton.Location = New System.Drawing.Point(380, 10)
-        Me.ArgumentsSelelctButton.Name = "ArgumentsSelelctButton"
-        Me.HelpProvider1.SetShowHelp(Me.ArgumentsSelelctButton, True)
-        Me.ArgumentsSelelctButton.Size = New System.Drawing.Size(25, 23)
-        Me.ArgumentsSelelctButton.TabIndex = 11
-        Me.ArgumentsSelelctButton.UseVisualStyleBackColor = True
+        Me.ArgumentsSelectButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.HelpProvider1.SetHelpString(Me.ArgumentsSelectButton, "Select arguments.")
+        Me.ArgumentsSelectButton.Image = CType(resources.GetObject("ArgumentsSelectButton.Image"), System.Drawing.Image)
+        Me.ArgumentsSelectButton.Location = New System.Drawing.Point(380, 10)
+        Me.ArgumentsSelectButton.Name = "ArgumentsSelectButton"
+        Me.HelpProvider1.SetShowHelp(Me.ArgumentsSelectButton, True)
+        Me.ArgumentsSelectButton.Size = New System.Drawing.Size(25, 23)
+        Me.ArgumentsSelectButton.TabIndex = 11
+        Me.ArgumentsSelectButton.UseVisualStyleBackColor = True
         '
         'Label5
         '
@@ -370,7 +370,7 @@ Partial Class EventsInputForm
     Friend WithEvents FileSelectButton As System.Windows.Forms.Button
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
     Friend WithEvents ArgumentsTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents ArgumentsSelelctButton As System.Windows.Forms.Button
+    Friend WithEvents ArgumentsSelectButton As System.Windows.Forms.Button
     Friend WithEvents VerbsComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents EventInfoGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox

@@ -69,11 +69,11 @@ Public Class EventsInputForm
         RemindingNoteTextBox.Clear()
         FileSelectButton.Enabled = (DirectCast(EventsTypeComboBox.SelectedItem, EventType) = EventType.Execute)
         ' The note was just cleared, so this is False until a path is entered.
-        ArgumentsSelelctButton.Enabled = FileSelectButton.Enabled AndAlso RemindingNoteTextBox.Text <> String.Empty
-        ArgumentsTextBox.Enabled = ArgumentsSelelctButton.Enabled
+        ArgumentsSelectButton.Enabled = FileSelectButton.Enabled AndAlso RemindingNoteTextBox.Text <> String.Empty
+        ArgumentsTextBox.Enabled = ArgumentsSelectButton.Enabled
         ArgumentsTextBox.Clear()
         VerbsComboBox.SelectedIndex = -1
-        VerbsComboBox.Enabled = ArgumentsSelelctButton.Enabled
+        VerbsComboBox.Enabled = ArgumentsSelectButton.Enabled
         If FileSelectButton.Enabled Then
             EventInfoGroupBox.Text = "File Path / Web Address:"
         Else
@@ -90,7 +90,7 @@ Public Class EventsInputForm
         End If
     End Sub
 
-    Private Sub ArgumentsSelelctButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArgumentsSelelctButton.Click
+    Private Sub ArgumentsSelectButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArgumentsSelectButton.Click
         OpenFileDialog1.Multiselect = True
         OpenFileDialog1.FileName = String.Empty
         If OpenFileDialog1.ShowDialog(Me) = DialogResult.OK Then
@@ -127,7 +127,7 @@ Public Class EventsInputForm
         VerbsComboBox.Items.Clear()
         If verbs.Length > 0 AndAlso FileSelectButton.Enabled Then
             ' Arguments can only be picked for .exe paths.
-            ArgumentsSelelctButton.Enabled = RemindingNoteTextBox.Text.EndsWith(".exe", StringComparison.OrdinalIgnoreCase)
+            ArgumentsSelectButton.Enabled = RemindingNoteTextBox.Text.EndsWith(".exe", StringComparison.OrdinalIgnoreCase)
             ' A blank first item means no verb, and index 0 selects it by default.
             VerbsComboBox.Items.Add(String.Empty)
             For Each item As String In verbs
@@ -136,7 +136,7 @@ Public Class EventsInputForm
             VerbsComboBox.Enabled = True
             VerbsComboBox.SelectedIndex = 0
         Else
-            ArgumentsSelelctButton.Enabled = False
+            ArgumentsSelectButton.Enabled = False
             VerbsComboBox.Enabled = False
         End If
     End Sub
@@ -145,7 +145,7 @@ Public Class EventsInputForm
         If ArgumentsTextBox.TextLength > 2003 Then
             MessageBox.Show("Arguments must be no more than 2003 characters!", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ' Setting None keeps the dialog open despite OK_Button's OK result. MaxLength only
-            ' stops typing, while ArgumentsSelelctButton can set longer text.
+            ' stops typing, while ArgumentsSelectButton can set longer text.
             Me.DialogResult = Windows.Forms.DialogResult.None
         End If
     End Sub

@@ -469,7 +469,7 @@ Partial Public Class OptionsDialog
 
         Me.ClockTransparencyUpDown.Value = mainForm.ClockTransparency
 
-        Me.DigigalTimeColorButton.BackColor = My.Settings.DigitalTimeColor
+        Me.DigitalTimeColorButton.BackColor = My.Settings.DigitalTimeColor
 
         Me.HandsMotionComboBox.SelectedItem = mainForm.HandsMotion
         Me.HandsStyleComboBox.SelectedItem = mainForm.HandsStyle

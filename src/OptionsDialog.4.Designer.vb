@@ -4,7 +4,7 @@ Partial Class OptionsDialog
     Friend WithEvents CenterBrushComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
     Friend WithEvents Label64 As System.Windows.Forms.Label
-    Friend WithEvents DigigalTimeColorButton As System.Windows.Forms.Button
+    Friend WithEvents DigitalTimeColorButton As System.Windows.Forms.Button
     Friend WithEvents Label66 As System.Windows.Forms.Label
     Friend WithEvents Label65 As System.Windows.Forms.Label
     Friend WithEvents HandsBrushModeComboBox As System.Windows.Forms.ComboBox

@@ -193,7 +193,7 @@ Partial Public Class OptionsDialog
         SecondHighlightColorButton.Click, SecondColorButton.Click, _
         MinuteHighlightColorButton.Click, MinuteColorButton.Click, _
         HourHighlightColorButton.Click, HourColorButton.Click, _
-        DigigalTimeColorButton.Click, CenterHighlightColorButton.Click, _
+        DigitalTimeColorButton.Click, CenterHighlightColorButton.Click, _
         CenterColorButton.Click, BigMarkersHighlightColorButton.Click, _
         BigMarkersColorButton.Click, BackgroundTimeColorButton.Click
 

@@ -107,7 +107,7 @@ Partial Class OptionsDialog
         Me.BackgroundTimeOffsetYUpDown = New System.Windows.Forms.NumericUpDown
         Me.GroupBox20 = New System.Windows.Forms.GroupBox
         Me.Label64 = New System.Windows.Forms.Label
-        Me.DigigalTimeColorButton = New System.Windows.Forms.Button
+        Me.DigitalTimeColorButton = New System.Windows.Forms.Button
         Me.Label56 = New System.Windows.Forms.Label
         Me.GroupBox17 = New System.Windows.Forms.GroupBox
         Me.MoreMSComponentsButton = New System.Windows.Forms.Button
@@ -454,13 +454,13 @@ Partial Class OptionsDialog
         Me.GroupBox20.Size = New System.Drawing.Size(212, 80)
         Me.GroupBox20.Text = "Digital time"
         Me.GroupBox20.Controls.Add(Me.Label64)
-        Me.GroupBox20.Controls.Add(Me.DigigalTimeColorButton)
+        Me.GroupBox20.Controls.Add(Me.DigitalTimeColorButton)
         Me.GroupBox20.Controls.Add(Me.Label56)
         Me.Label64.Location = New System.Drawing.Point(10, 22)
         Me.Label64.Text = "Color"
         Me.Label64.AutoSize = True
-        Me.DigigalTimeColorButton.Location = New System.Drawing.Point(60, 18)
-        Me.DigigalTimeColorButton.Size = New System.Drawing.Size(60, 23)
+        Me.DigitalTimeColorButton.Location = New System.Drawing.Point(60, 18)
+        Me.DigitalTimeColorButton.Size = New System.Drawing.Size(60, 23)
         Me.Label56.Location = New System.Drawing.Point(10, 48)
         Me.Label56.Text = "Stopwatch and time zones"
         Me.Label56.AutoSize = True
