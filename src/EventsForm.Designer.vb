@@ -59,7 +59,7 @@ Partial Class EventsForm
         Me.BindingNavigatorAddNewItem = New System.Windows.Forms.ToolStripButton()
         Me.EventsTBBindingNavigatorSaveItem = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.EdingingViewButton = New System.Windows.Forms.ToolStripButton()
+        Me.EditingViewButton = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.IGotItButton = New System.Windows.Forms.ToolStripButton()
         Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
@@ -255,7 +255,7 @@ Partial Class EventsForm
         Me.EventsTBBindingNavigator.CountItem = Me.BindingNavigatorCountItem
         Me.EventsTBBindingNavigator.DeleteItem = Me.BindingNavigatorDeleteItem
         Me.EventsTBBindingNavigator.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
-        Me.EventsTBBindingNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorMoveFirstItem, Me.BindingNavigatorMovePreviousItem, Me.BindingNavigatorSeparator, Me.BindingNavigatorPositionItem, Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.BindingNavigatorMoveNextItem, Me.BindingNavigatorMoveLastItem, Me.BindingNavigatorSeparator2, Me.BindingNavigatorAddNewItem, Me.BindingNavigatorDeleteItem, Me.EventsTBBindingNavigatorSaveItem, Me.ToolStripSeparator1, Me.EdingingViewButton, Me.ToolStripSeparator2, Me.IGotItButton})
+        Me.EventsTBBindingNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorMoveFirstItem, Me.BindingNavigatorMovePreviousItem, Me.BindingNavigatorSeparator, Me.BindingNavigatorPositionItem, Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.BindingNavigatorMoveNextItem, Me.BindingNavigatorMoveLastItem, Me.BindingNavigatorSeparator2, Me.BindingNavigatorAddNewItem, Me.BindingNavigatorDeleteItem, Me.EventsTBBindingNavigatorSaveItem, Me.ToolStripSeparator1, Me.EditingViewButton, Me.ToolStripSeparator2, Me.IGotItButton})
         Me.EventsTBBindingNavigator.Location = New System.Drawing.Point(3, 16)
         Me.EventsTBBindingNavigator.MoveFirstItem = Me.BindingNavigatorMoveFirstItem
         Me.EventsTBBindingNavigator.MoveLastItem = Me.BindingNavigatorMoveLastItem
@@ -365,14 +365,14 @@ Partial Class EventsForm
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
         '
-        'EdingingViewButton
+        'EditingViewButton
         '
-        Me.EdingingViewButton.AutoSize = False
-        Me.EdingingViewButton.Image = CType(resources.GetObject("EdingingViewButton.Image"), System.Drawing.Image)
-        Me.EdingingViewButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.EdingingViewButton.Name = "EdingingViewButton"
-        Me.EdingingViewButton.Size = New System.Drawing.Size(75, 22)
-        Me.EdingingViewButton.Text = "Advanced"
+        Me.EditingViewButton.AutoSize = False
+        Me.EditingViewButton.Image = CType(resources.GetObject("EditingViewButton.Image"), System.Drawing.Image)
+        Me.EditingViewButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.EditingViewButton.Name = "EditingViewButton"
+        Me.EditingViewButton.Size = New System.Drawing.Size(75, 22)
+        Me.EditingViewButton.Text = "Advanced"
         '
         'ToolStripSeparator2
         '
@@ -433,7 +433,7 @@ Partial Class EventsForm
     Friend WithEvents EventsTBBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents EventsTBDataGridView As System.Windows.Forms.DataGridView
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents EdingingViewButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents EditingViewButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents IGotItButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator

@@ -120,7 +120,7 @@ Public Class EventsForm
     ''' </summary>
     Public Property Advanced() As Boolean
         Get
-            Return Me.EdingingViewButton.Text = "Basic"
+            Return Me.EditingViewButton.Text = "Basic"
         End Get
         Set(ByVal value As Boolean)
             ' Four columns are shown only in advanced mode.
@@ -129,11 +129,11 @@ Public Class EventsForm
             Me.EventsTBDataGridView.Columns("AttainButtonColumn").Visible = value
             Me.EventsTBDataGridView.Columns("AttainColumn").Visible = value
             If value Then
-                Me.EdingingViewButton.Text = "Basic"
-                Me.EdingingViewButton.ToolTipText = "Switch to basic editing mode."
+                Me.EditingViewButton.Text = "Basic"
+                Me.EditingViewButton.ToolTipText = "Switch to basic editing mode."
             Else
-                Me.EdingingViewButton.Text = "Advanced"
-                Me.EdingingViewButton.ToolTipText = "Switch to advanced editing mode."
+                Me.EditingViewButton.Text = "Advanced"
+                Me.EditingViewButton.ToolTipText = "Switch to advanced editing mode."
             End If
         End Set
     End Property
@@ -143,7 +143,7 @@ Public Class EventsForm
         Me.InitializeComponent()
         ' The combo items are enum names, so the cells store the name strings that RowPrePaint
         ' compares with "Once" and "AfterStart".
-        For Each alarmValue As EventType In [Enum].GetValues(GetType(AlarmType))
+        For Each alarmValue As AlarmType In [Enum].GetValues(GetType(AlarmType))
             CType(Me.EventsTBDataGridView.Columns("AlarmColumn"), DataGridViewComboBoxColumn).Items.Add([Enum].GetName(GetType(AlarmType), alarmValue))
         Next
         Dim h As Int16 = 0
@@ -216,17 +216,17 @@ Public Class EventsForm
         ' default of 14:37:00 on the same day.
         Me.ClockDBDataSet.EventsTB.Columns("Time").DefaultValue = New Date(clockValue.Year, clockValue.Month, clockValue.Day, clockValue.Hour, clockValue.Minute, 0)
 
-        Dim strConnString As String
+        Dim databasePath As String
 
         ' The database lives at CommonApplicationData\CompanyName\ProductName\ClockDB.mdb.
-        strConnString = _
+        databasePath = _
         [Environment].GetFolderPath([Environment].SpecialFolder.CommonApplicationData) & _
         "\" & My.Application.Info.CompanyName & _
         "\" & My.Application.Info.ProductName & "\ClockDB.mdb"
 
         ' The Jet 4.0 OLE DB provider is available only to 32-bit processes. The connection string
         ' must be set before Fill runs.
-        Me.EventsTBTableAdapter.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & strConnString
+        Me.EventsTBTableAdapter.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & databasePath
 
         ' ClearBeforeFill is True, so every load replaces the rows rather than appending to them.
         Me.EventsTBTableAdapter.Fill(Me.ClockDBDataSet.EventsTB)
@@ -417,11 +417,11 @@ Public Class EventsForm
                     ElseIf columnName = "AttainButtonColumn" Then
                         ' Call 'AttainForm
                         If row.Cells("InformationColumn").Value IsNot DBNull.Value Then
-                            Dim ob As New AttainForm
-                            ob.FilePath = CType(row.Cells("InformationColumn").Value, String)
-                            ob.Verb = CType(row.Cells("AttainColumn").Value, String)
-                            If ob.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                                row.Cells("AttainColumn").Value = ob.Verb
+                            Dim verbDialog As New AttainForm
+                            verbDialog.FilePath = CType(row.Cells("InformationColumn").Value, String)
+                            verbDialog.Verb = CType(row.Cells("AttainColumn").Value, String)
+                            If verbDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                                row.Cells("AttainColumn").Value = verbDialog.Verb
                             End If
                         End If
                     End If
@@ -533,10 +533,10 @@ Public Class EventsForm
 
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EdingingViewButton.Click
+    Private Sub EditingViewButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditingViewButton.Click
         ' The text reads "Advanced" while basic mode is shown, so clicking switches to the other
         ' mode.
-        Me.Advanced = Me.EdingingViewButton.Text = "Advanced"
+        Me.Advanced = Me.EditingViewButton.Text = "Advanced"
     End Sub
 
     Private Sub IGotItButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IGotItButton.Click

@@ -142,7 +142,7 @@ Public Class EventsInputForm
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        If ArgumentsTextBox.TextLength > 2003 Then
+        If ArgumentsTextBox.TextLength > ArgumentsTextBox.MaxLength Then
             MessageBox.Show("Arguments must be no more than 2003 characters!", My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             ' Setting None keeps the dialog open despite OK_Button's OK result. MaxLength only
             ' stops typing, while ArgumentsSelectButton can set longer text.
