@@ -1111,8 +1111,8 @@ Public Class ClockForm
     End Sub
 
     ''' <summary>
-    ''' Runs the command of a hotkey pressed while the clock has the focus; the hotkey ids are 100
-    ''' to 108, in the order of the Options dialog's SetValues.
+    ''' Runs the command of a hotkey pressed while the clock has the focus; the hotkey ids are the
+    ''' ones that the Options dialog's SetValues gives, 100 to 108.
     ''' </summary>
     Private Sub ClockForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         Dim hotkeys() As Keys = {My.Settings.HotkeySayTime, My.Settings.HotkeyAlwaysOnTop, My.Settings.HotkeySendBack, _
