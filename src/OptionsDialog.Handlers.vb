@@ -7,7 +7,7 @@ Partial Public Class OptionsDialog
 
 #Region "Design"
 
-    Private Sub BrushComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles HandsBrushComboBox.SelectedIndexChanged
+    Private Sub HandsBrushComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles HandsBrushComboBox.SelectedIndexChanged
         HandsDrawingBrush = DirectCast(HandsBrushComboBox.SelectedItem, DrawingBrush)
         ' Unbinding first clears the previous enum's items. For a brush without modes, the list
         ' then stays empty as well as disabled, and the paint handler falls back to its default
@@ -74,10 +74,10 @@ Partial Public Class OptionsDialog
     ''' </summary>
     Private Sub ImageComboBox_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles ImageComboBox.SelectionChangeCommitted
         ' Each item must convert to Integer, and that number is read as an ImageType.
-        Dim clockItemType As ImageType = CType(ImageComboBox.SelectedItem, Integer)
+        Dim selectedImageType As ImageType = CType(ImageComboBox.SelectedItem, Integer)
         ' The button is disabled first so that only the Custom case turns it back on.
         ImageButton.Enabled = False
-        Select Case clockItemType
+        Select Case selectedImageType
             Case ImageType.Custom
                 ImageButton.Enabled = True
                 ' Choosing Custom clears the image until a file is picked with ImageButton. If the
@@ -129,8 +129,8 @@ Partial Public Class OptionsDialog
     ''' state and never touches ClockImage.
     ''' </summary>
     Private Sub ImageComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ImageComboBox.SelectedIndexChanged
-        Dim clockItemType As ImageType = CType(ImageComboBox.SelectedItem, Integer)
-        ImageButton.Enabled = (clockItemType = ImageType.Custom)
+        Dim selectedImageType As ImageType = CType(ImageComboBox.SelectedItem, Integer)
+        ImageButton.Enabled = (selectedImageType = ImageType.Custom)
     End Sub
 
     Private Sub ImageButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ImageButton.Click
@@ -226,10 +226,10 @@ Partial Public Class OptionsDialog
     End Sub
 
     ''' <summary>
-    ''' The digital time is drawn in the SymbolsPainted handler, which reads this check box. A
+    ''' The background time is drawn in the SymbolsPainted handler, which reads this check box. A
     ''' repaint is therefore enough to show or hide it.
     ''' </summary>
-    Private Sub DigitalTimeCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BackgroundTimeCheckBox.CheckedChanged
+    Private Sub BackgroundTimeCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BackgroundTimeCheckBox.CheckedChanged
         ' The colour button is usable only while the time overlay is on.
         BackgroundTimeColorButton.Enabled = BackgroundTimeCheckBox.Checked
         Clock1.Refresh()
@@ -240,8 +240,7 @@ Partial Public Class OptionsDialog
     ''' reapplies the remembered view through BigMarkersView.
     ''' </summary>
     Private Sub BigMarkersVisibleCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BigMarkersVisibleCheckBox.CheckedChanged
-        Dim bigMarkersVisible As Boolean = BigMarkersVisibleCheckBox.Checked
-        If bigMarkersVisible Then
+        If BigMarkersVisibleCheckBox.Checked Then
             BigMarkersView = _bigMarkersView
         Else
             If Clock1.Initialized Then
@@ -252,7 +251,7 @@ Partial Public Class OptionsDialog
         End If
     End Sub
 
-    Private Sub SmallMarkersCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SmallMarkersVisibleCheckBox.CheckedChanged
+    Private Sub SmallMarkersVisibleCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SmallMarkersVisibleCheckBox.CheckedChanged
         If Clock1.Initialized Then
             Dim smallMarkersVisible As Boolean = SmallMarkersVisibleCheckBox.Checked
             For Each marker As AnalogClock.Marker In Clock1.SmallMarkers
@@ -631,7 +630,7 @@ Partial Public Class OptionsDialog
 #End Region
 
 
-    Private Sub Clock1_CenterPointPaint(ByVal sender As Object, ByVal e As AnalogClock.PaintEventArgs) Handles Clock1.CenterPointPainting
+    Private Sub Clock1_CenterPointPainting(ByVal sender As Object, ByVal e As AnalogClock.PaintEventArgs) Handles Clock1.CenterPointPainting
 
         Dim centerElement As AnalogClock.Center = DirectCast(sender, AnalogClock.Center)
 

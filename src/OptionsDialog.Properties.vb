@@ -3,7 +3,6 @@ Option Strict Off
 Imports System.Globalization
 
 Imports AnalogClock
-Imports System.Windows.Forms
 
 Partial Public Class OptionsDialog
     Inherits System.Windows.Forms.Form
@@ -18,8 +17,8 @@ Partial Public Class OptionsDialog
         Set(ByVal value As TimeSpan)
             ' Today's date only carries the time. Seconds are dropped, and so are any whole days
             ' in value.
-            Dim now = Date.Today
-            AlarmIntervalPicker.Value = New Date(now.Year, now.Month, now.Day, value.Hours, value.Minutes, 0)
+            Dim today = Date.Today
+            AlarmIntervalPicker.Value = New Date(today.Year, today.Month, today.Day, value.Hours, value.Minutes, 0)
         End Set
     End Property
 
@@ -192,22 +191,22 @@ Partial Public Class OptionsDialog
             ' This centres the square clock in Panel1. With Option Strict Off, the Double results
             ' are rounded into the Integer fields. Example: for a 300x200 panel and size 150, X =
             ' 150 - 75 = 75 and Y = 100 - 75 = 25.
-            Dim halfSize As Point
-            halfSize.X = Me.Panel1.Width / 2
-            halfSize.Y = Me.Panel1.Height / 2
+            Dim centeredLocation As Point
+            centeredLocation.X = Me.Panel1.Width / 2
+            centeredLocation.Y = Me.Panel1.Height / 2
 
             Clock1.Size = New Size(value, value)
             ' Width is used for both axes because the clock is always square.
-            halfSize.X -= Clock1.Size.Width / 2
-            halfSize.Y -= Clock1.Size.Width / 2
+            centeredLocation.X -= Clock1.Size.Width / 2
+            centeredLocation.Y -= Clock1.Size.Width / 2
 
             ' If the clock overflows the panel on either axis, both coordinates are pinned to 1,
             ' not only the axis that overflows.
-            If halfSize.X < 0 OrElse halfSize.Y < 0 Then
-                halfSize.X = 1
-                halfSize.Y = 1
+            If centeredLocation.X < 0 OrElse centeredLocation.Y < 0 Then
+                centeredLocation.X = 1
+                centeredLocation.Y = 1
             End If
-            Clock1.Location = halfSize
+            Clock1.Location = centeredLocation
 
             Me.SizeLabel.Text = value
             ' This must lie within the range set in Load (10 to the working-area height), or
@@ -460,7 +459,7 @@ Partial Public Class OptionsDialog
 
         Me.AlarmInterval = mainForm.AlarmInterval
 
-        ' This reads ClockImageType through the default ClockForm instance, not through mainForm.
+        ' ClockForm here is the default instance, the same form as mainForm.
         ImageComboBox.SelectedItem = ClockForm.ClockImageType
 
         Me.ClockImage = mainForm.ClockImage
@@ -499,7 +498,7 @@ Partial Public Class OptionsDialog
         Me.SecondHighlightColor = mainForm.SecondHighlightColor
         Me.SecondWidthUpDown.Value = mainForm.SecondWidth
         Me.SecondLengthUpDown.Value = CDec(mainForm.SecondLength) * 100
-        Me.SecondHandVisibleCheckBox.Checked = mainForm.SecondhandVisible
+        Me.SecondHandVisibleCheckBox.Checked = mainForm.SecondHandVisible
 
         Me.CenterColorButton.BackColor = mainForm.CenterColor
         Me.CenterStyleComboBox.SelectedItem = mainForm.CenterStyle

@@ -1,5 +1,3 @@
-Imports AnalogClock
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class OptionsDialog
     Inherits System.Windows.Forms.Form
